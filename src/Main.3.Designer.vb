@@ -1,0 +1,55 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckIfSteamIsRunningAtStartupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickCheckOfBulldozerAtStartupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartArma3ToolsexeAtStartupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FontToPAAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MikeroToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditYoursettingsiniFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents RunSteamToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AlwaysStartWithDebugToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenLogsFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DePewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeRapToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeWrpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ElitnessToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PboProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PublisherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_main As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiscToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MountPDriveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnmountPDriveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DiagnosticToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreferencesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExternalToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LauncherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsiniFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AlwaysHideAtStartupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckIfSteamIsRunningAtStartupToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowLicenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SteamToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PoseidonToolsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MikerosToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GameUpdaterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileAssocToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuldozerConfiguratorToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileAssocToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuldozerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MapFoldersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenSamplesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenArma3ToolsDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
