@@ -15,7 +15,7 @@ Partial Public Class Main
 
         arma3tools_common.debug.write(sender.name + " " + e.ToString, "INFO", False)
 
-        If Not license.isSigned() Then
+        If Not arma3tools_common.license.isSigned() Then
             license.Show()
         End If
 
@@ -146,6 +146,18 @@ Partial Public Class Main
 
     End Sub
 
+
+    Public Enum ProcessType
+        standard
+        askForConfirmation
+        openDirectory
+        openGui
+        runAsShell
+        runExternal
+        runInternalUI
+        runInternalStandard
+        runInternalStandard_v2
+    End Enum
 
     ''' <summary>
     ''' Dispatches on type; the meaning of application depends on it: a file under currentPath for
@@ -345,6 +357,10 @@ Partial Public Class Main
         UnmountPDriveToolStripMenuItem.Visible = True
         MountPDriveToolStripMenuItem1.Visible = True
 
+    End Sub
+
+    Private Sub checkSetting(ByVal item As ToolStripMenuItem, ByVal value As Boolean)
+        item.Checked = value
     End Sub
 
     Private Sub btn_audio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AudioToolStripMenuItem.Click

@@ -1383,7 +1383,6 @@ Partial Class Main
         '
         'ToolStripContainer1.TopToolStripPanel
         '
-        Me.ToolStripContainer1.TopToolStripPanel.BackColor = System.Drawing.Color.Transparent
         Me.ToolStripContainer1.TopToolStripPanel.Controls.Add(Me.mnu_main)
         '
         'mnu_main

@@ -106,16 +106,16 @@ Public Class Options
 
         ' A3_User and P_DriveUser hold "1" for a user-chosen path and "0" for the default; the
         ' Load handler reads them back with the same meaning.
-        iniOperations.writeKey("Arma3", "A3_User", IIf(Default_PathToA3.Checked, "0", "1"), True)
+        fnc.writeInikey("Arma3", "A3_User", IIf(Default_PathToA3.Checked, "0", "1"), True)
         ' Paths are written wrapped in double quotes.
-        iniOperations.writeKey("Arma3", "A3_Path", Chr(34) & PathToA3.Text & Chr(34), False)
+        fnc.writeInikey("Arma3", "A3_Path", Chr(34) & PathToA3.Text & Chr(34), False)
 
-        iniOperations.writeKey("P_Drive", "P_DriveUser", IIf(Default_PathToPDrive.Checked, "0", "1"), True)
-        iniOperations.writeKey("P_Drive", "P_DrivePath", Chr(34) & PathToPDrive.Text & Chr(34), False)
+        fnc.writeInikey("P_Drive", "P_DriveUser", IIf(Default_PathToPDrive.Checked, "0", "1"), True)
+        fnc.writeInikey("P_Drive", "P_DrivePath", Chr(34) & PathToPDrive.Text & Chr(34), False)
 
         ' An invalid Poseidon path is not saved, so the key keeps its earlier value.
         If PathToPoseidon.Text.IsDirectory Then
-            iniOperations.writeKey("thirdparty", "poseidonPath", Chr(34) & PathToPoseidon.Text & Chr(34), False)
+            fnc.writeInikey("thirdparty", "poseidonPath", Chr(34) & PathToPoseidon.Text & Chr(34), False)
         End If
 
         Close()

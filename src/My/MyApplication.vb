@@ -24,11 +24,10 @@ Namespace My
                 debugApp.logOperation("New mode(internal)")
                 Dim myProcess As New Process
                 myProcess.StartInfo.Arguments = ""
-                myProcess.StartInfo.FileName = "runOnStartup.bat"
+                myProcess.StartInfo.FileName = My.Application.Info.DirectoryPath + "\internal\runOnStartup.bat"
                 myProcess.StartInfo.WorkingDirectory = My.Application.Info.DirectoryPath + "\internal"
                 myProcess.StartInfo.Domain = "Arma3ToolsDummyDomain"
-                ' With shell execute, WorkingDirectory is where the relative FileName is looked
-                ' up, so runOnStartup.bat resolves inside the internal folder.
+                ' The full path is given: Mono does not look a relative FileName up in WorkingDirectory.
                 myProcess.StartInfo.UseShellExecute = True
                 debugApp.logOperation("StartInfo=" + myProcess.StartInfo.FileName + "; " + myProcess.StartInfo.Domain + "; " + myProcess.StartInfo.WorkingDirectory)
                 myProcess.Start()

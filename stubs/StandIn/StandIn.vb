@@ -1,0 +1,21 @@
+' Stand-in for every tool the launcher starts (and for Steam, as steam.exe): it appends its own
+' path, arguments and working folder to standins.log in the installation folder (the nearest
+' folder above it that holds steam_api.dll) and exits. As steam.exe it keeps running until
+' stopped, unless another Steam stand-in already runs, as a second start of Steam hands over and ends.
+Module StandIn
+    Sub Main(ByVal args As String())
+        Dim exe As String = Reflection.Assembly.GetEntryAssembly().Location
+        Dim folder As String = IO.Path.GetDirectoryName(exe)
+        Dim install As String = folder
+        While install IsNot Nothing AndAlso Not IO.File.Exists(IO.Path.Combine(install, "steam_api.dll"))
+            install = IO.Path.GetDirectoryName(install)
+        End While
+        Dim line As String = exe & " | " & String.Join(" ", args) & " | " & Environment.CurrentDirectory
+        IO.File.AppendAllText(IO.Path.Combine(If(install, folder), "standins.log"), line & Environment.NewLine)
+
+        Dim name As String = IO.Path.GetFileNameWithoutExtension(exe)
+        If name.ToLower = "steam" AndAlso Process.GetProcessesByName(name).Length < 2 Then
+            Threading.Thread.Sleep(Threading.Timeout.Infinite)
+        End If
+    End Sub
+End Module

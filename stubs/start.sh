@@ -1,0 +1,12 @@
+#!/bin/bash
+# Builds, lays out the stand-in installation in install/ and starts the launcher in it with mono,
+# under the given DISPLAY or else Xvfb. The Steam stand-in is started first, as a user's Steam
+# would be running, unless NO_STEAM=1. Arguments are handed to the launcher.
+set -e
+root=$(cd "$(dirname "$0")/.." && pwd)
+inst="$root/install"
+"$root/stubs/layout.sh" "$inst"
+cd "$inst"
+export HOME="$inst/home" MONO_REGISTRY_PATH="$inst/registry" MONO_IOMAP=all PATH="$inst/hostbin:$PATH"
+[ "${NO_STEAM:-0}" = 1 ] || pgrep -f "$inst/steam/steam.exe" >/dev/null || (mono "$inst/steam/steam.exe" &)
+if [ -n "$DISPLAY" ]; then exec mono Arma3Tools.exe "$@"; else exec xvfb-run -a mono Arma3Tools.exe "$@"; fi
