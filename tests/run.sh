@@ -1,0 +1,18 @@
+#!/bin/bash
+# Builds, lays out a stand-in installation in a temporary folder, puts the tests and the xunit
+# console runner beside the launcher there (its code reads the folder it runs from) and runs them
+# under mono, with the given DISPLAY or else Xvfb.
+set -e
+root=$(cd "$(dirname "$0")/.." && pwd)
+inst=$(mktemp -d)/install
+"$root/stubs/layout.sh" "$inst"
+dotnet build "$root/tests/Launcher.Tests.vbproj" -c Release -nologo -v q -clp:ErrorsOnly
+cp -r "$root"/tests/bin/Release/net48/. "$HOME"/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/. "$inst"
+# xunit's libraries need the .NET Standard facades, which Debian's Mono leaves out: the SDK's own
+# copies for .NET Framework serve.
+sdk=$(dotnet --list-sdks | tail -1 | sed 's/^\([^ ]*\) \[\(.*\)\]$/\2\/\1/')
+cp -n "$sdk"/Microsoft/Microsoft.NET.Build.Extensions/net461/lib/*.dll "$inst"
+cd "$inst"
+export HOME="$inst/home" MONO_REGISTRY_PATH="$inst/registry" MONO_IOMAP=all PATH="$inst/hostbin:$PATH"
+run=(mono xunit.console.exe Launcher.Tests.dll -noappdomain -parallel none "$@")
+if [ -n "$DISPLAY" ]; then "${run[@]}"; else xvfb-run -a "${run[@]}"; fi
