@@ -43,24 +43,7 @@ Partial Public Class Main
 
         If steam_api.SteamAPI_IsSteamRunning() Then steam_api.SteamAPI_Shutdown()
 
-        If steam_api.SteamAPI_IsSteamRunning Then
-            For Each it In New ToolStripMenuItem() {SteamToolStripMenuItem, RunSteamToolStripMenuItem}
-                With it
-                    .Text = "Steam is running"
-                    .Image = My.Resources.isUp
-                    .ForeColor = Drawing.Color.DarkGreen
-                End With
-            Next
-        Else
-            For Each it In New ToolStripMenuItem() {SteamToolStripMenuItem, RunSteamToolStripMenuItem}
-                With it
-                    .Text = "Steam is not running"
-                    .ToolTipText = "Click here to run Steam"
-                    .ForeColor = Drawing.Color.DarkRed
-                End With
-            Next
-        End If
-
+        showSteamState()
 
         If steam_api.SteamAPI_IsSteamRunning Then
             RunSteamToolStripMenuItem.Text = "Steam is running"
@@ -92,6 +75,9 @@ Partial Public Class Main
             checkSetting(.CheckIfSteamIsRunningAtStartupToolStripMenuItem1, My.Settings.startSteamAtStartup)
             checkSetting(.AlwaysStartMinimizedToolStripMenuItem, My.Settings.startHidden)
             checkSetting(.AlwaysHideAtStartupToolStripMenuItem, My.Settings.startHidden)
+            checkSetting(.QuickCheckOfBulldozerAtStartupToolStripMenuItem, My.Settings.checkBulldozerAtStartup)
+            checkSetting(.StartArma3ToolsexeAtStartupToolStripMenuItem, My.Settings.LaunchAtStartup)
+            checkSetting(.AlwaysStartWithDebugToolStripMenuItem, My.Settings.startDebug)
             ' These checks reflect whether a startup item with this exact name exists, not a value
             ' in My.Settings.
             checkSetting(.MountPDriveOnStartupToolStripMenuItem, LibCommon.Helpers.Windows.IsStartUpItem("A3 Project Drive"))
@@ -196,7 +182,7 @@ Partial Public Class Main
                     Print("System.IO.File.Exists: " & configuration.currentPath & "\" & application, "INFO")
                 End If
 
-                configuration.startInfo.FileName = application
+                configuration.startInfo.FileName = configuration.currentPath & "\" & application
                 configuration.startInfo.Arguments = arguments
                 Process.Start(configuration.startInfo)
 
@@ -325,7 +311,7 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click, mnu_notify_close.Click
         Me.Close()
     End Sub
 
@@ -339,10 +325,12 @@ Partial Public Class Main
                                       ByVal e As System.EventArgs) _
         Handles btn_devPMapDisk.Click,
                 MountPDriveToolStripMenuItem.Click,
-                MountPDriveToolStripMenuItem1.Click
-        ' Mounts P: through the workdrive tool with /mount P: /y; the menu entries are updated
-        ' afterwards.
-        runInternal.standard("workdrive", "workdrive", "/mount P: /y", False)
+                MountPDriveToolStripMenuItem1.Click,
+                UnmountPDriveToolStripMenuItem.Click,
+                UnmountPDriveToolStripMenuItem1.Click
+        ' Mounts P: through the workdrive tool with /mount P: /y (the Unmount entries with /unmount
+        ' P: /y); the menu entries are updated afterwards.
+        runInternal.standard("workdrive", "workdrive", If(sender Is UnmountPDriveToolStripMenuItem Or sender Is UnmountPDriveToolStripMenuItem1, "/unmount P: /y", "/mount P: /y"), False)
 
         If My.Computer.FileSystem.DirectoryExists("p:\") Then
             UnmountPDriveToolStripMenuItem.Visible = True
@@ -665,10 +653,11 @@ Partial Public Class Main
                         Dim ps As New Process
 
                         ' Started through the shell from currentPath\internal, without waiting for
-                        ' it to finish.
+                        ' it to finish. The full path is given: Mono does not look a relative
+                        ' FileName up in WorkingDirectory.
                         With ps.StartInfo
                             .Arguments = ""
-                            .FileName = "runOnDemand.bat"
+                            .FileName = configuration.currentPath & "\internal\runOnDemand.bat"
                             .WorkingDirectory = configuration.currentPath & "\internal"
                             .Domain = "Arma3ToolsDummyDomain"
                             .UseShellExecute = True
@@ -704,5 +693,231 @@ Partial Public Class Main
         End With
     End Sub
 
+    Private Sub showSteamState()
+        If steam_api.SteamAPI_IsSteamRunning Then
+            For Each it In New ToolStripMenuItem() {SteamToolStripMenuItem, RunSteamToolStripMenuItem}
+                With it
+                    .Text = "Steam is running"
+                    .Image = My.Resources.isUp
+                    .ForeColor = Drawing.Color.DarkGreen
+                End With
+            Next
+        Else
+            For Each it In New ToolStripMenuItem() {SteamToolStripMenuItem, RunSteamToolStripMenuItem}
+                With it
+                    .Text = "Steam is not running"
+                    .ToolTipText = "Click here to run Steam"
+                    .ForeColor = Drawing.Color.DarkRed
+                End With
+            Next
+        End If
+    End Sub
+
+    Private Sub btn_tp_Click(ByVal sender As System.Object,
+                             ByVal e As System.EventArgs) Handles btn_tp.Click, TerrainProcessorToolStripMenuItem.Click
+        runInternal.standard("TerrainProcessor", True)
+    End Sub
+
+    Private Sub btn_tv2_Click(ByVal sender As System.Object,
+                              ByVal e As System.EventArgs) Handles btn_tv2.Click, TexView2ToolStripMenuItem2.Click
+        runInternal.standard("TexView2", True)
+    End Sub
+
+    Private Sub btn_fsm_Click(ByVal sender As System.Object,
+                              ByVal e As System.EventArgs) Handles btn_fsm.Click, FSMEditorToolStripMenuItem2.Click
+        runInternal.standard("FSMEditor", True)
+    End Sub
+
+    Private Sub btn_gu_Click(ByVal sender As System.Object,
+                             ByVal e As System.EventArgs) Handles btn_gu.Click, GameUpdaterToolStripMenuItem.Click
+        runInternal.standard("GameUpdater", True)
+    End Sub
+
+    Private Sub ModHashCalculator_Click(ByVal sender As System.Object,
+                                        ByVal e As System.EventArgs) _
+        Handles ModHashCalculatorToolStripMenuItem.Click, ModHashCalculatorToolStripMenuItem1.Click
+        runInternal.standard("ModHashCalculator", True)
+    End Sub
+
+    Private Sub WAVToLIPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WAVToLIPToolStripMenuItem.Click
+        proceed(ProcessType.runInternalStandard_v2, "WAVToLIPGUI", "", "Audio")
+    End Sub
+
+    Private Sub WAVToWSSToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WAVToWSSToolStripMenuItem.Click
+        proceed(ProcessType.runInternalStandard_v2, "WAVToWSSGUI", "", "Audio")
+    End Sub
+
+    Private Sub WSSDecoderToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WSSDecoderToolStripMenuItem.Click
+        proceed(ProcessType.runInternalStandard_v2, "WSSDecoderGUI", "", "Audio")
+    End Sub
+
+    Private Sub btn_audioDir_Click(ByVal sender As System.Object,
+                                   ByVal e As System.EventArgs) Handles btn_audioDir.Click
+        proceed(ProcessType.openDirectory, "Audio")
+    End Sub
+
+    Private Sub btn_bankRevDir_Click(ByVal sender As System.Object,
+                                     ByVal e As System.EventArgs) Handles btn_bankRevDir.Click
+        proceed(ProcessType.openDirectory, "bankRev")
+    End Sub
+
+    Private Sub OpenLogsFolder_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles OpenLogsFolderToolStripMenuItem.Click, OpenLogsFolderToolStripMenuItem1.Click
+        proceed(ProcessType.openDirectory, "Logs")
+    End Sub
+
+    Private Sub OpenArma3ToolsDirectoryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenArma3ToolsDirectoryToolStripMenuItem.Click
+        proceed(ProcessType.openDirectory, "")
+    End Sub
+
+    Private Sub OpenSamplesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenSamplesToolStripMenuItem.Click
+        proceed(ProcessType.openDirectory, "Samples")
+    End Sub
+
+    ''' <summary>
+    ''' Opens a folder outside the tools folder as openDirectory does; a missing one reports
+    ''' main_error(-1).
+    ''' </summary>
+    Private Sub openFolder(ByVal folder As String)
+        If Not Directory.Exists(folder) Then
+            main_error(-1)
+        Else
+            configuration.sCommand = "explorer """ & folder & """"
+            Print("sCommand=""" & configuration.sCommand & """", "INFO")
+            Shell("cmd.exe /c" & configuration.sCommand, AppWinStyle.MinimizedFocus)
+        End If
+    End Sub
+
+    Private Sub OpenPDriveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenPDriveToolStripMenuItem.Click
+        openFolder("P:\")
+    End Sub
+
+    Private Sub MikerosToolsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MikerosToolsToolStripMenuItem.Click
+        openFolder(runExternal.getPath("mikero"))
+    End Sub
+
+    Private Sub MapFoldersToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MapFoldersToolStripMenuItem.Click
+        proceed(ProcessType.standard, "mapfolders.bat", "", "")
+    End Sub
+
+    Private Sub SettingsiniFile_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles SettingsiniFileToolStripMenuItem.Click, EditYoursettingsiniFileToolStripMenuItem.Click
+        If Not Options.Visible Then Options.ShowDialog()
+    End Sub
+
+    Private Sub mnu_notify_show_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnu_notify_show.Click
+        With Me
+            .mnu_notify_show.Visible = False
+            .mnu_notify_hide.Visible = True
+            .Show()
+        End With
+    End Sub
+
+    Private Sub mnu_notify_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnu_notify.Opening
+        mnu_notify_show.Visible = Not Me.Visible
+        mnu_notify_hide.Visible = Me.Visible
+        showSteamState()
+    End Sub
+
+    Private Sub RunSteamToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles RunSteamToolStripMenuItem.Click, SteamToolStripMenuItem.Click
+        If Not steam_api.SteamAPI_IsSteamRunning Then
+            proceed(ProcessType.runExternal, runExternal.getPath("steam"), "", "")
+        End If
+        showSteamState()
+    End Sub
+
+    Private Sub startHidden_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles AlwaysHideAtStartupToolStripMenuItem.Click, AlwaysStartMinimizedToolStripMenuItem.Click
+        My.Settings.startHidden = Not My.Settings.startHidden
+        checkSetting(AlwaysHideAtStartupToolStripMenuItem, My.Settings.startHidden)
+        checkSetting(AlwaysStartMinimizedToolStripMenuItem, My.Settings.startHidden)
+    End Sub
+
+    Private Sub startSteamAtStartup_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles CheckIfSteamIsRunningAtStartupToolStripMenuItem.Click, CheckIfSteamIsRunningAtStartupToolStripMenuItem1.Click
+        My.Settings.startSteamAtStartup = Not My.Settings.startSteamAtStartup
+        checkSetting(CheckIfSteamIsRunningAtStartupToolStripMenuItem, My.Settings.startSteamAtStartup)
+        checkSetting(CheckIfSteamIsRunningAtStartupToolStripMenuItem1, My.Settings.startSteamAtStartup)
+    End Sub
+
+    Private Sub checkBulldozerAtStartup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles QuickCheckOfBulldozerAtStartupToolStripMenuItem.Click
+        My.Settings.checkBulldozerAtStartup = Not My.Settings.checkBulldozerAtStartup
+        checkSetting(QuickCheckOfBulldozerAtStartupToolStripMenuItem, My.Settings.checkBulldozerAtStartup)
+    End Sub
+
+    Private Sub startDebug_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AlwaysStartWithDebugToolStripMenuItem.Click
+        My.Settings.startDebug = Not My.Settings.startDebug
+        checkSetting(AlwaysStartWithDebugToolStripMenuItem, My.Settings.startDebug)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the startup item that LibCommon.Helpers.Windows.IsStartUpItem looks for, running the
+    ''' launcher with arguments, or removes it.
+    ''' </summary>
+    Private Sub setStartUpItem(ByVal name As String, ByVal enabled As Boolean, ByVal arguments As String)
+        Using key = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+            If enabled Then
+                key.SetValue(name, """" & configuration.ApplicationPath & """ " & arguments)
+            Else
+                key.DeleteValue(name, False)
+            End If
+        End Using
+    End Sub
+
+    Private Sub LaunchAtStartup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StartArma3ToolsexeAtStartupToolStripMenuItem.Click
+        My.Settings.LaunchAtStartup = Not My.Settings.LaunchAtStartup
+        setStartUpItem("Arma 3 Tools", My.Settings.LaunchAtStartup, "")
+        checkSetting(StartArma3ToolsexeAtStartupToolStripMenuItem, My.Settings.LaunchAtStartup)
+    End Sub
+
+    Private Sub MountPDriveOnStartup_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles MountPDriveOnStartupToolStripMenuItem.Click, MountPDriveOnStartupToolStripMenuItem1.Click
+        My.Settings.MountPOnStartup = Not LibCommon.Helpers.Windows.IsStartUpItem("A3 Project Drive")
+        setStartUpItem("A3 Project Drive", My.Settings.MountPOnStartup, "/mode=run /tool=mapdisk")
+        checkSetting(MountPDriveOnStartupToolStripMenuItem, My.Settings.MountPOnStartup)
+        checkSetting(MountPDriveOnStartupToolStripMenuItem1, My.Settings.MountPOnStartup)
+    End Sub
+
+    ''' <summary>
+    ''' Applies the start-up settings that nothing else applies, once the window is shown.
+    ''' </summary>
+    Private Sub Main_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        If My.Settings.startHidden Then mnu_notify_hide_Click(sender, e)
+        If My.Settings.startSteamAtStartup Then RunSteamToolStripMenuItem_Click(sender, e)
+        If My.Settings.checkBulldozerAtStartup Then fnc.checkBuldozer()
+        If My.Settings.startDebug Then debugApp.displayStdOut()
+    End Sub
+
+    Private Sub checkBuldozer_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles BuldozerToolStripMenuItem.Click, BuldozerConfiguratorToolStripMenuItem1.Click
+        fnc.checkBuldozer()
+    End Sub
+
+    Private Sub PoseidonTools_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles PoseidonToolsToolStripMenuItem.Click, PoseidonToolsToolStripMenuItem1.Click
+        proceed(ProcessType.runExternal, runExternal.getPath("bipte"))
+        fnc.showNotifyStartNonSupported("Poseidon Tools")
+    End Sub
+
+    Private Sub MikeroTool_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles PboProjectToolStripMenuItem.Click, ElitnessToolStripMenuItem.Click, DePewToolStripMenuItem.Click,
+                DeRapToolStripMenuItem.Click, DeWrpToolStripMenuItem.Click
+        proceed(ProcessType.runExternal, runExternal.getPath("mikero") & "\" & sender.Text & ".exe")
+        fnc.showNotifyStartExternal(sender.Text)
+    End Sub
+
+    Private Sub FileAssoc_Click(ByVal sender As Object, ByVal e As EventArgs) _
+        Handles FileAssocToolStripMenuItem.Click, FileAssocToolStripMenuItem1.Click
+        fnc.addKeys_HKCR()
+    End Sub
+
+    Private Sub LauncherToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LauncherToolStripMenuItem.Click
+        Process.Start(configuration.wikiLink)
+    End Sub
+
+    Private Sub LatestNewsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LatestNewsToolStripMenuItem.Click
+        Process.Start(My.Resources.wiki_link)
+    End Sub
 
 End Class

@@ -133,7 +133,16 @@ Public Class fnc
 
     Public Const GW_HWNDNEXT = 2
 
+    ''' <summary>
+    ''' Opens .paa and .pac files with TexView 2 and .fsm files with the FSM editor of the tools folder.
+    ''' </summary>
     Shared Sub addKeys_HKCR()
+        For Each ext As String In {".paa", ".pac", ".fsm"}
+            Dim tool As String = If(ext = ".fsm", "FSMEditor", "TexView2")
+            Using key = My.Computer.Registry.ClassesRoot.CreateSubKey(ext & "\shell\open\command")
+                key.SetValue("", """" & currentPath & "\" & tool & "\" & tool & ".exe"" ""%1""")
+            End Using
+        Next
     End Sub
 
 End Class

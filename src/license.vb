@@ -38,6 +38,8 @@ Public Class license
             Application.Exit()
             Me.Close()
         Else
+            ' Consent is already given, so this close hides the window as Yes does.
+            _clicked = True
             Main.Show()
             Main.Focus()
             Me.Close()

@@ -62,7 +62,7 @@ Public Class runExternal
 
         Select Case application
             Case "bipte"
-                Return Config.IniGet("thirdparty", "poseidonPath", String.Empty) & "\poseidon.exe"
+                Return Config.IniGet("thirdparty", "poseidonPath", configuration.settingsIni) & "\poseidon.exe"
             Case "steam"
                 If My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Wow6432Node\Valve\Steam") IsNot Nothing Then
                     appPath = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\Valve\Steam", "InstallPath", defaultPath)

@@ -21,7 +21,7 @@ Public Class runInternal
             Application = Application & "GUI"
         Else
             Application = relPath & "\" & Application & "GUI.exe"
-            relPath = "\" & relPath
+            relPath = currentPath
         End If
         StartProcess(Application, relPath)
 
@@ -109,7 +109,7 @@ Public Class runInternal
         Dim externalProcess As New Process()
         Dim startInfo As New ProcessStartInfo()
         With startInfo
-            .FileName = fileName
+            .FileName = filePath
             .WorkingDirectory = workingDirectory
             .Arguments = arguments
         End With

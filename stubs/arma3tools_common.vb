@@ -20,9 +20,16 @@ Namespace arma3tools_common
     End Class
 
     Public NotInheritable Class Steam_api
+        ''' <summary>
+        ''' True while a process named steam runs. Under Mono a managed Steam runs as mono, so a
+        ''' process whose command line starts steam.exe counts as well.
+        ''' </summary>
         Public Shared Function SteamAPI_IsSteamRunning() As Boolean
-            For Each p As Process In Process.GetProcessesByName("steam")
-                If String.Equals(p.ProcessName, "steam", StringComparison.OrdinalIgnoreCase) Then Return True
+            If Process.GetProcessesByName("steam").Length > 0 Then Return True
+            For Each p As Process In Process.GetProcesses()
+                Dim cmdline As String = "/proc/" & p.Id & "/cmdline"
+                If p.ProcessName.StartsWith("mono") AndAlso IO.File.Exists(cmdline) AndAlso
+                    IO.File.ReadAllText(cmdline).ToLower.Contains("steam.exe") Then Return True
             Next
             Return False
         End Function

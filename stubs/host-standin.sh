@@ -5,7 +5,7 @@
 # the explorer that its /c command names, as cmd.exe would.
 d=$(cd "$(dirname "$0")" && pwd)
 while [ "$d" != / ] && [ ! -f "$d/steam_api.dll" ]; do d=$(dirname "$d"); done
-echo "$0 | $* | $PWD" >> "$d/standins.log"
+printf '%s | %s | %s\n' "$0" "$*" "$PWD" >> "$d/standins.log"
 case "$(basename "$0")" in cmd|cmd.exe)
   first=${1#/[cC]}; shift; [ -n "$first" ] && set -- "$first" "$@"
   [ "$1" = explorer ] && shift && exec "$(dirname "$0")/explorer" "$@" ;;

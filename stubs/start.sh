@@ -8,5 +8,5 @@ inst="$root/install"
 "$root/stubs/layout.sh" "$inst"
 cd "$inst"
 export HOME="$inst/home" MONO_REGISTRY_PATH="$inst/registry" MONO_IOMAP=all PATH="$inst/hostbin:$PATH"
-[ "${NO_STEAM:-0}" = 1 ] || pgrep -f "$inst/steam/steam.exe" >/dev/null || (mono "$inst/steam/steam.exe" &)
+[ "${NO_STEAM:-0}" = 1 ] || (mono "$inst/steam/steam.exe" &)
 if [ -n "$DISPLAY" ]; then exec mono Arma3Tools.exe "$@"; else exec xvfb-run -a mono Arma3Tools.exe "$@"; fi

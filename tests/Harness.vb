@@ -70,10 +70,22 @@ Public NotInheritable Class UI
         If signed Then arma3tools_common.license.sign()
         Dim m As Launcher.Main = Nothing
         Run(Sub()
+                Launcher.My.MyProject.Forms.license = Nothing
+                If Not signed Then Launcher.My.MyProject.Forms.Main = Nothing
                 m = Main()
                 m.Show()
+                If signed Then
+                    Launcher.My.MyProject.Forms.license = Nothing
+                    m.Enabled = True
+                End If
             End Sub)
         Return m
+    End Function
+
+    ''' <summary>Drops the current Main, so that the next one loads again.</summary>
+    Public Shared Function FreshMain() As Launcher.Main
+        Run(Sub() Launcher.My.MyProject.Forms.Main = Nothing)
+        Return ShowMain()
     End Function
 
     ''' <summary>A control or menu entry of a form, by its name, private or not.</summary>
@@ -86,6 +98,11 @@ Public NotInheritable Class UI
                 Dim c = form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form)
                 c.PerformClick()
             End Sub)
+    End Sub
+
+    ''' <summary>Calls a private method of a form on the UI thread.</summary>
+    Public Shared Sub Invoke(form As Object, name As String, ParamArray args As Object())
+        Run(Sub() form.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, args))
     End Sub
 
     Public Shared Function LastDialog() As String
@@ -147,4 +164,23 @@ Public NotInheritable Class StandIns
         Dim logPath = Path.Combine(Install, "Logs", "Arma3Tools.log")
         Return If(File.Exists(logPath), New FileInfo(logPath).Length, 0)
     End Function
+End Class
+
+''' <summary>The Steam stand-in of the installation, started and stopped by the tests.</summary>
+Public NotInheritable Class Steam
+    Public Shared Sub Start()
+        If arma3tools_common.Steam_api.SteamAPI_IsSteamRunning() Then Return
+        Process.Start(New ProcessStartInfo(Path.Combine(StandIns.Install, "steam", "steam.exe")) With {.UseShellExecute = False})
+        Dim until = DateTime.Now.AddSeconds(15)
+        While Not arma3tools_common.Steam_api.SteamAPI_IsSteamRunning() AndAlso DateTime.Now < until
+            Threading.Thread.Sleep(100)
+        End While
+    End Sub
+
+    Public Shared Sub [Stop]()
+        For Each p In Process.GetProcessesByName("steam").Concat(Process.GetProcessesByName("Steam"))
+            p.Kill()
+            p.WaitForExit()
+        Next
+    End Sub
 End Class

@@ -1,7 +1,8 @@
 ' Stand-in for every tool the launcher starts (and for Steam, as steam.exe): it appends its own
 ' path, arguments and working folder to standins.log in the installation folder (the nearest
 ' folder above it that holds steam_api.dll) and exits. As steam.exe it keeps running until
-' stopped, unless another Steam stand-in already runs, as a second start of Steam hands over and ends.
+' stopped, unless another Steam stand-in already runs (it holds steam.lock beside it), as a second
+' start of Steam hands over and ends.
 Module StandIn
     Sub Main(ByVal args As String())
         Dim exe As String = Reflection.Assembly.GetEntryAssembly().Location
@@ -13,9 +14,13 @@ Module StandIn
         Dim line As String = exe & " | " & String.Join(" ", args) & " | " & Environment.CurrentDirectory
         IO.File.AppendAllText(IO.Path.Combine(If(install, folder), "standins.log"), line & Environment.NewLine)
 
-        Dim name As String = IO.Path.GetFileNameWithoutExtension(exe)
-        If name.ToLower = "steam" AndAlso Process.GetProcessesByName(name).Length < 2 Then
-            Threading.Thread.Sleep(Threading.Timeout.Infinite)
+        If IO.Path.GetFileNameWithoutExtension(exe).ToLower = "steam" Then
+            Try
+                Using IO.File.Open(IO.Path.Combine(folder, "steam.lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                    Threading.Thread.Sleep(Threading.Timeout.Infinite)
+                End Using
+            Catch ex As IO.IOException
+            End Try
         End If
     End Sub
 End Module
