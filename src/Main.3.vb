@@ -802,7 +802,7 @@ Partial Public Class Main
 
     Private Sub SettingsiniFile_Click(ByVal sender As Object, ByVal e As EventArgs) _
         Handles SettingsiniFileToolStripMenuItem.Click, EditYoursettingsiniFileToolStripMenuItem.Click
-        If Not Options.Visible Then Options.ShowDialog()
+        Options.ShowDialog()
     End Sub
 
     Private Sub mnu_notify_show_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnu_notify_show.Click

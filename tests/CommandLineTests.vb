@@ -1,15 +1,14 @@
 ''' <summary>The launcher started as a program, with its command line.</summary>
 Public Class CommandLineTests
 
-    Private Shared Function RunToEnd(args As String, Optional env As String = Nothing) As String()
+    Private Shared Function RunToEnd(args As String, Optional waitFor As String = "") As String()
         Dim mark = StandIns.Mark()
         Dim psi As New ProcessStartInfo(Path.Combine(StandIns.Install, "Arma3Tools.exe"), args) With {
             .UseShellExecute = False, .WorkingDirectory = StandIns.Install}
-        If env IsNot Nothing Then psi.EnvironmentVariables("HOME") = env
         Using p = Process.Start(psi)
             Assert.True(p.WaitForExit(30000))
         End Using
-        Threading.Thread.Sleep(500)
+        StandIns.WaitFor(mark, waitFor, 5000)
         Return StandIns.LinesSince(mark)
     End Function
 
@@ -20,14 +19,14 @@ Public Class CommandLineTests
     <InlineData("mapdisk", "workdrive.exe | /mount |")>
     <InlineData("mapfodler", "mapfolders.bat |")>
     Public Sub RunModeStartsTheToolAndEnds(tool As String, expected As String)
-        Assert.Contains(RunToEnd("/mode=run /tool=" & tool), Function(l) l.Contains(expected))
+        Assert.Contains(RunToEnd("/mode=run /tool=" & tool, expected), Function(l) l.Contains(expected))
     End Sub
 
     <Fact>
     Public Sub RunModeStartsSteamWhenItIsNotRunning()
         Steam.Stop()
         Try
-            Assert.Contains(RunToEnd("/mode=run /tool=steam"), Function(l) l.Contains("Steam.exe"))
+            Assert.Contains(RunToEnd("/mode=run /tool=steam", "Steam.exe"), Function(l) l.Contains("Steam.exe"))
         Finally
             Steam.Stop()
         End Try
@@ -41,7 +40,7 @@ Public Class CommandLineTests
     <Fact>
     Public Sub StartupScriptAndOneTimePatchRunAtStart()
         LibCommon.Config.RegSet("arma 3 tools", "patch", "0")
-        Dim lines = RunToEnd("/mode=run /tool=mapdisk")
+        Dim lines = RunToEnd("/mode=run /tool=mapdisk", "buldozer_x64.exe")
         Assert.Contains(lines, Function(l) l.Contains("runOnStartup.bat"))
         Assert.Contains(lines, Function(l) l.Contains("buldozer_x64.exe"))
         Assert.DoesNotContain(RunToEnd("/mode=run /tool=mapdisk"), Function(l) l.Contains("buldozer_x64.exe"))
@@ -77,14 +76,22 @@ Public Class CommandLineTests
 
     <Fact>
     Public Sub WithoutTheVendorKeySteamStartsTheToolsAndTheLauncherEnds()
+        ' The splash's one-time patch writes under the vendor key, so the key is taken away after it,
+        ' and the check runs on a thread of its own, as it ends its thread.
         Steam.Stop()
-        Dim home = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(home)
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\bohemia interactive")
+        Dim mark = StandIns.Mark()
         Try
-            Dim lines = RunToEnd("", home)
-            Assert.Contains(lines, Function(l) l.Contains("steam.exe | -silent"))
-            Assert.Contains(lines, Function(l) l.Contains("steam.exe | -applaunch 233800"))
+            Dim t As New Threading.Thread(Sub()
+                                              Dim m As New Launcher.Main()
+                                              GetType(Launcher.Main).GetMethod("checkInstallation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, Nothing)
+                                          End Sub)
+            t.Start()
+            Assert.True(t.Join(30000))
+            Assert.Contains("steam.exe | -silent", StandIns.WaitFor(mark, "-silent"))
+            Assert.Contains("steam.exe | -applaunch 233800", StandIns.WaitFor(mark, "-applaunch"))
         Finally
+            LibCommon.Config.RegSet("Arma 3 Tools", "version", "1.0")
             Steam.Stop()
         End Try
     End Sub

@@ -178,9 +178,12 @@ Public NotInheritable Class Steam
     End Sub
 
     Public Shared Sub [Stop]()
-        For Each p In Process.GetProcessesByName("steam").Concat(Process.GetProcessesByName("Steam"))
-            p.Kill()
-            p.WaitForExit()
+        For Each p In Process.GetProcesses()
+            Dim cmdline = "/proc/" & p.Id & "/cmdline"
+            If p.ProcessName.StartsWith("mono") AndAlso File.Exists(cmdline) AndAlso File.ReadAllText(cmdline).ToLower.Contains("steam.exe") Then
+                p.Kill()
+                p.WaitForExit()
+            End If
         Next
     End Sub
 End Class

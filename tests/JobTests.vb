@@ -56,7 +56,7 @@ Public Class JobTests
     <Fact>
     Public Sub DiagnosticRunsItsBatchAndTells()
         Assert.Contains("| -autoStart |", ClickAndWait("btn_diag", "Arma3Tools_diag_retail.bat"))
-        Assert.StartsWith("Diagnostic started", UI.Main().main_notify.BalloonTipText)
+        Assert.StartsWith("Diagnostic started", UI.ShowMain().main_notify.BalloonTipText)
     End Sub
 
     <Fact>

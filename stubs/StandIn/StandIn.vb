@@ -16,7 +16,8 @@ Module StandIn
 
         If IO.Path.GetFileNameWithoutExtension(exe).ToLower = "steam" Then
             Try
-                Using IO.File.Open(IO.Path.Combine(folder, "steam.lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                Using lock = IO.File.Open(IO.Path.Combine(folder, "steam.lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    lock.Lock(0, 1)
                     Threading.Thread.Sleep(Threading.Timeout.Infinite)
                 End Using
             Catch ex As IO.IOException
