@@ -27,9 +27,12 @@ Namespace arma3tools_common
         Public Shared Function SteamAPI_IsSteamRunning() As Boolean
             If Process.GetProcessesByName("steam").Length > 0 Then Return True
             For Each p As Process In Process.GetProcesses()
-                Dim cmdline As String = "/proc/" & p.Id & "/cmdline"
-                If p.ProcessName.StartsWith("mono") AndAlso IO.File.Exists(cmdline) AndAlso
-                    IO.File.ReadAllText(cmdline).ToLower.Contains("steam.exe") Then Return True
+                Try
+                    If p.ProcessName.StartsWith("mono") AndAlso
+                        IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").ToLower.Contains("steam.exe") Then Return True
+                Catch ex As Exception When TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is IO.IOException
+                    ' The process ended while it was looked at.
+                End Try
             Next
             Return False
         End Function

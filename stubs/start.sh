@@ -9,4 +9,4 @@ inst="$root/install"
 cd "$inst"
 export HOME="$inst/home" MONO_REGISTRY_PATH="$inst/registry" MONO_IOMAP=all PATH="$inst/hostbin:$PATH"
 [ "${NO_STEAM:-0}" = 1 ] || (mono "$inst/steam/steam.exe" &)
-if [ -n "$DISPLAY" ]; then exec mono Arma3Tools.exe "$@"; else exec xvfb-run -a mono Arma3Tools.exe "$@"; fi
+if [ -n "$DISPLAY" ]; then exec mono Arma3Tools.exe "$@"; else exec xvfb-run -a -s "-screen 0 1024x768x24" mono Arma3Tools.exe "$@"; fi

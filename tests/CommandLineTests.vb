@@ -46,32 +46,27 @@ Public Class CommandLineTests
         Assert.DoesNotContain(RunToEnd("/mode=run /tool=mapdisk"), Function(l) l.Contains("buldozer_x64.exe"))
     End Sub
 
-    Private Shared Sub PressEnterOn(title As String)
-        Using xdo = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name """ & title & """ windowfocus --sync key Return") With {.UseShellExecute = False})
-            Assert.True(xdo.WaitForExit(30000))
+    ''' <summary>The launcher, started with args, is still held by the window it shows after a few seconds.</summary>
+    Private Shared Function HeldByItsWindow(args As String) As Boolean
+        Using p = StandIns.Launch(args)
+            Dim held = Not p.WaitForExit(5000)
+            If held Then p.Kill()
+            Return held
         End Using
+    End Function
+
+    <Fact>
+    Public Sub UnknownToolIsRefusedWithItsMessage()
+        Dim mark = StandIns.Mark()
+        Assert.True(HeldByItsWindow("/mode=run /tool=nothing"))
+        Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains(".exe |"))
     End Sub
 
     <Fact>
-    Public Sub UnknownToolIsRefused()
-        Using p = StandIns.Launch("/mode=run /tool=nothing")
-            PressEnterOn("^Arma3Tools$")
-            Assert.True(p.WaitForExit(15000))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub LicenceModeShowsTheLicenceAloneForTheTool()
-        Using p = StandIns.Launch("/tool=Addon_Builder /mode=license")
-            Try
-                Using xdo = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ""Agreement for Addon Builder""") With {.UseShellExecute = False})
-                    Assert.True(xdo.WaitForExit(30000))
-                    Assert.Equal(0, xdo.ExitCode)
-                End Using
-            Finally
-                p.Kill()
-            End Try
-        End Using
+    Public Sub LicenceModeShowsTheLicenceAlone()
+        Dim mark = StandIns.LauncherLogMark()
+        Assert.True(HeldByItsWindow("/tool=Addon_Builder /mode=license"))
+        Assert.False(StandIns.WaitForLauncherLog(mark, "Begin of diagnostic", 100))
     End Sub
 
     <Fact>
@@ -79,12 +74,14 @@ Public Class CommandLineTests
         ' The splash's one-time patch writes under the vendor key, so the key is taken away after it,
         ' and the check runs on a thread of its own, as it ends its thread.
         Steam.Stop()
+        Launcher.configuration.exists = False
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\bohemia interactive")
         Dim mark = StandIns.Mark()
         Try
             Dim t As New Threading.Thread(Sub()
-                                              Dim m As New Launcher.Main()
-                                              GetType(Launcher.Main).GetMethod("checkInstallation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, Nothing)
+                                              Using m As New Launcher.Main()
+                                                  GetType(Launcher.Main).GetMethod("checkInstallation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, Nothing)
+                                              End Using
                                           End Sub)
             t.Start()
             Assert.True(t.Join(30000))

@@ -35,7 +35,8 @@ Public NotInheritable Class UI
                 Dim text = f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).
                     Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))
                 Dialogs.Add(f.Text & ": " & String.Join(" ", text))
-                f.DialogResult = Answer
+                Dim button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Answer)
+                If button IsNot Nothing Then button.PerformClick() Else f.DialogResult = Answer
             End If
         Next
     End Sub
@@ -54,11 +55,11 @@ Public NotInheritable Class UI
         If err IsNot Nothing Then Throw New TargetInvocationException(err)
     End Sub
 
-    ''' <summary>Starts action on the UI thread without waiting, for one that opens a modal form.</summary>
+    ''' <summary>Starts action on the UI thread, for one that opens a modal form, and waits until it shows.</summary>
     Public Shared Sub Post(action As Action)
         Start()
         invoker.BeginInvoke(action)
-        Thread.Sleep(500)
+        WaitUntil(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal AndAlso f.Visible))
     End Sub
 
     Public Shared Function Main() As Launcher.Main
@@ -103,6 +104,15 @@ Public NotInheritable Class UI
     ''' <summary>Calls a private method of a form on the UI thread.</summary>
     Public Shared Sub Invoke(form As Object, name As String, ParamArray args As Object())
         Run(Sub() form.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, args))
+    End Sub
+
+    Public Shared Sub WaitUntil(condition As Func(Of Boolean))
+        Dim until = DateTime.Now.AddSeconds(10)
+        Dim done = False
+        Do
+            Run(Sub() done = condition())
+            If Not done Then Thread.Sleep(100)
+        Loop Until done OrElse DateTime.Now > until
     End Sub
 
     Public Shared Function LastDialog() As String
@@ -180,10 +190,13 @@ Public NotInheritable Class Steam
     Public Shared Sub [Stop]()
         For Each p In Process.GetProcesses()
             Dim cmdline = "/proc/" & p.Id & "/cmdline"
-            If p.ProcessName.StartsWith("mono") AndAlso File.Exists(cmdline) AndAlso File.ReadAllText(cmdline).ToLower.Contains("steam.exe") Then
-                p.Kill()
-                p.WaitForExit()
-            End If
+            Try
+                If p.ProcessName.StartsWith("mono") AndAlso File.ReadAllText(cmdline).ToLower.Contains("steam.exe") Then
+                    p.Kill()
+                    p.WaitForExit()
+                End If
+            Catch ex As Exception When TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is IOException
+            End Try
         Next
     End Sub
 End Class

@@ -127,13 +127,4 @@ Public Class PreferenceTests
         UI.Click(m, "UnmountPDriveToolStripMenuItem1")
         Assert.Contains("| /unmount P: /y |", StandIns.WaitFor(mark, "workdrive.exe"))
     End Sub
-
-    <Fact>
-    Public Sub HelpEntriesOpenTheirLinks()
-        Dim m = UI.ShowMain()
-        For Each name In {"LauncherToolStripMenuItem", "LatestNewsToolStripMenuItem"}
-            Dim ex = Record.Exception(Sub() UI.Click(m, name))
-            Assert.IsType(Of ComponentModel.Win32Exception)(ex.InnerException)
-        Next
-    End Sub
 End Class

@@ -20,7 +20,7 @@ Public Class StartTests
         Dim mark = StandIns.Mark()
         Try
             Using p = StandIns.Launch("")
-                Dim xdo = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ""Arma3Tools: Launcher"" windowfocus --sync key Return") With {.UseShellExecute = False})
+                Dim xdo = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ""Arma3Tools: Launcher"" windowfocus %1 sleep 0.5 key Return") With {.UseShellExecute = False})
                 Assert.True(xdo.WaitForExit(30000))
                 Assert.Contains("/mode=validate", StandIns.WaitFor(mark, "starter.exe"))
                 Assert.True(p.WaitForExit(15000))

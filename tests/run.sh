@@ -14,5 +14,8 @@ sdk=$(dotnet --list-sdks | tail -1 | sed 's/^\([^ ]*\) \[\(.*\)\]$/\2\/\1/')
 cp -n "$sdk"/Microsoft/Microsoft.NET.Build.Extensions/net461/lib/*.dll "$inst"
 cd "$inst"
 export HOME="$inst/home" MONO_REGISTRY_PATH="$inst/registry" MONO_IOMAP=all PATH="$inst/hostbin:$PATH"
-run=(mono xunit.console.exe Launcher.Tests.dll -noappdomain -parallel none "$@")
-if [ -n "$DISPLAY" ]; then "${run[@]}"; else xvfb-run -a "${run[@]}"; fi
+# Mono's window system can fail while it shuts down after the last test, so the result comes
+# from the runner's report rather than its exit code.
+run=(mono xunit.console.exe Launcher.Tests.dll -noappdomain -parallel none -xml results.xml "$@")
+if [ -n "$DISPLAY" ]; then "${run[@]}" || true; else xvfb-run -a -s "-screen 0 1024x768x24" "${run[@]}" || true; fi
+grep -o '<assembly [^>]*' results.xml | grep ' failed="0"' | grep -q ' errors="0"'
