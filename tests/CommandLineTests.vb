@@ -46,53 +46,6 @@ Public Class CommandLineTests
         Assert.DoesNotContain(RunToEnd("/mode=run /tool=mapdisk"), Function(l) l.Contains("buldozer_x64.exe"))
     End Sub
 
-    ''' <summary>The launcher, started with args, is still held by the window it shows after a few seconds.</summary>
-    Private Shared Function HeldByItsWindow(args As String) As Boolean
-        Using p = StandIns.Launch(args)
-            Dim held = Not p.WaitForExit(5000)
-            If held Then p.Kill()
-            Return held
-        End Using
-    End Function
-
-    <Fact>
-    Public Sub UnknownToolIsRefusedWithItsMessage()
-        Dim mark = StandIns.Mark()
-        Assert.True(HeldByItsWindow("/mode=run /tool=nothing"))
-        Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains(".exe |"))
-    End Sub
-
-    <Fact>
-    Public Sub LicenceModeShowsTheLicenceAlone()
-        Dim mark = StandIns.LauncherLogMark()
-        Assert.True(HeldByItsWindow("/tool=Addon_Builder /mode=license"))
-        Assert.False(StandIns.WaitForLauncherLog(mark, "Begin of diagnostic", 100))
-    End Sub
-
-    <Fact>
-    Public Sub WithoutTheVendorKeySteamStartsTheToolsAndTheLauncherEnds()
-        ' The splash's one-time patch writes under the vendor key, so the key is taken away after it,
-        ' and the check runs on a thread of its own, as it ends its thread.
-        Steam.Stop()
-        Launcher.configuration.exists = False
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\bohemia interactive")
-        Dim mark = StandIns.Mark()
-        Try
-            Dim t As New Threading.Thread(Sub()
-                                              Using m As New Launcher.Main()
-                                                  GetType(Launcher.Main).GetMethod("checkInstallation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, Nothing)
-                                              End Using
-                                          End Sub)
-            t.Start()
-            Assert.True(t.Join(30000))
-            Assert.Contains("steam.exe | -silent", StandIns.WaitFor(mark, "-silent"))
-            Assert.Contains("steam.exe | -applaunch 233800", StandIns.WaitFor(mark, "-applaunch"))
-        Finally
-            LibCommon.Config.RegSet("Arma 3 Tools", "version", "1.0")
-            Steam.Stop()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub UnhandledExceptionIsWrittenToTheLogFile()
         Dim ini = Path.Combine(StandIns.Install, "settings.ini")

@@ -97,6 +97,7 @@ Public NotInheritable Class UI
     Public Shared Sub Click(form As Object, name As String)
         Run(Sub()
                 Dim c = form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form)
+                If TypeOf form Is Form Then CType(form, Form).Activate()
                 c.PerformClick()
             End Sub)
     End Sub

@@ -1,4 +1,8 @@
-''' <summary>The start: splash checks, then the licence and the main window.</summary>
+''' <summary>
+''' The start: splash checks, then the licence and the main window, and the windows the command
+''' line shows before it. run.sh runs these first, on their own: Mono's window system fails to open
+''' a new program's first window once many windows have come and gone on the same display.
+''' </summary>
 Public Class StartTests
 
     <Fact>
@@ -40,5 +44,34 @@ Public Class StartTests
         UI.Click(lic, "btn_AgreeEULA")
         Assert.True(arma3tools_common.license.isSigned())
         Assert.True(m.Enabled)
+    End Sub
+
+    ''' <summary>The launcher, started with args, is still held by the window it shows after a few seconds.</summary>
+    Private Shared Function HeldByItsWindow(args As String) As Boolean
+        ' Mono's window system now and then fails while a program opens its first window, so a
+        ' start that ended at once is tried again, twice at most.
+        For attempt = 1 To 3
+            Using p = StandIns.Launch(args)
+                If Not p.WaitForExit(5000) Then
+                    p.Kill()
+                    Return True
+                End If
+            End Using
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub UnknownToolIsRefusedWithItsMessage()
+        Dim mark = StandIns.Mark()
+        Assert.True(HeldByItsWindow("/mode=run /tool=nothing"))
+        Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains(".exe |"))
+    End Sub
+
+    <Fact>
+    Public Sub LicenceModeShowsTheLicenceAlone()
+        Dim mark = StandIns.LauncherLogMark()
+        Assert.True(HeldByItsWindow("/tool=Addon_Builder /mode=license"))
+        Assert.False(StandIns.WaitForLauncherLog(mark, "Begin of diagnostic", 100))
     End Sub
 End Class

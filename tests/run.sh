@@ -16,6 +16,11 @@ cd "$inst"
 export HOME="$inst/home" MONO_REGISTRY_PATH="$inst/registry" MONO_IOMAP=all PATH="$inst/hostbin:$PATH"
 # Mono's window system can fail while it shuts down after the last test, so the result comes
 # from the runner's report rather than its exit code.
-run=(mono xunit.console.exe Launcher.Tests.dll -noappdomain -parallel none -xml results.xml "$@")
-if [ -n "$DISPLAY" ]; then "${run[@]}" || true; else xvfb-run -a -s "-screen 0 1024x768x24" "${run[@]}" || true; fi
-grep -o '<assembly [^>]*' results.xml | grep ' failed="0"' | grep -q ' errors="0"'
+# StartTests run first and on their own (see there).
+run() {
+  local cmd=(mono xunit.console.exe Launcher.Tests.dll -noappdomain -parallel none "$@")
+  if [ -n "$DISPLAY" ]; then "${cmd[@]}" || true; else xvfb-run -a -s "-screen 0 1024x768x24" "${cmd[@]}" || true; fi
+}
+run -class Launcher.Tests.StartTests -xml start.xml
+run -noclass Launcher.Tests.StartTests -xml results.xml
+for f in start.xml results.xml; do grep -o '<assembly [^>]*' $f | grep ' failed="0"' | grep -q ' errors="0"'; done
