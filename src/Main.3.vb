@@ -206,14 +206,7 @@ Partial Public Class Main
                 'Or open ../Archive directory.
             Case ProcessType.openDirectory     'Open Directory
                 ' Only the directory's existence is checked; a missing one reports main_error(-1).
-                If Not Directory.Exists(configuration.currentPath & "\" & application) Then
-                    Main.main_error(-1)
-                    Exit Sub
-                Else
-                    configuration.sCommand = "explorer """ & configuration.currentPath & "\" & application & """"
-                    Print("sCommand=""" & configuration.sCommand & """", "INFO")
-                    Shell("cmd.exe /c" & configuration.sCommand, AppWinStyle.MinimizedFocus)
-                End If
+                If Not Main.openFolder(configuration.currentPath & "\" & application) Then Exit Sub
 
             Case ProcessType.openGui    'Run as executable GUI
                 ' The GUI executable is named after its folder: application "X" runs
@@ -775,18 +768,19 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Opens a folder outside the tools folder as openDirectory does; a missing one reports
-    ''' main_error(-1).
+    ''' Opens a folder in the shell, for proceed's openDirectory and the folders outside the tools
+    ''' folder; a missing one reports main_error(-1) and gives False.
     ''' </summary>
-    Private Sub openFolder(ByVal folder As String)
+    Private Function openFolder(ByVal folder As String) As Boolean
         If Not Directory.Exists(folder) Then
             main_error(-1)
-        Else
-            configuration.sCommand = "explorer """ & folder & """"
-            Print("sCommand=""" & configuration.sCommand & """", "INFO")
-            Shell("cmd.exe /c" & configuration.sCommand, AppWinStyle.MinimizedFocus)
+            Return False
         End If
-    End Sub
+        configuration.sCommand = "explorer """ & folder & """"
+        Print("sCommand=""" & configuration.sCommand & """", "INFO")
+        Shell("cmd.exe /c" & configuration.sCommand, AppWinStyle.MinimizedFocus)
+        Return True
+    End Function
 
     Private Sub OpenPDriveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenPDriveToolStripMenuItem.Click
         openFolder("P:\")
