@@ -27,6 +27,11 @@ for e in AddonBuilder/AddonBuilder ObjectBuilder/ObjectBuilder objectbuilder/obj
          steam/Steam; do cp "$tool" "$dest/$e.exe"; done
 for e in hostbin/cmd.exe hostbin/cmd hostbin/explorer Arma3Tools_diag_retail.bat mapfolders.bat internal/runOnStartup.bat \
          internal/runOnDemand.bat; do cp "$root/stubs/host-standin.sh" "$dest/$e"; chmod +x "$dest/$e"; done
-reg() { mkdir -p "$1"; printf '<values>\n<value name="%s"\ntype="string">%s</value>\n</values>\n' "$2" "$3" > "$1/values.xml"; }
+# A value is seeded only where it is missing: those the launcher wrote (the licence consent, the
+# one-time patch mark) stay from one start to the next.
+reg() {
+  mkdir -p "$1"; [ -e "$1/values.xml" ] || printf '<values>\n</values>\n' > "$1/values.xml"
+  grep -q "name=\"$2\"" "$1/values.xml" || sed -i "s|</values>|<value name=\"$2\"\ntype=\"string\">$3</value>\n</values>|" "$1/values.xml"
+}
 reg "$dest/home/.mono/registry/CurrentUser/software/bohemia interactive/arma 3 tools" version 1.0
 reg "$dest/registry/LocalMachine/software/valve/steam" InstallPath "$dest/steam"
