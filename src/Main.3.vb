@@ -874,9 +874,15 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Applies the start-up settings that nothing else applies, once the window is shown.
+    ''' Applies the start-up settings that nothing else applies, once the window is shown and the
+    ''' current message is done, as on Windows, where Shown is posted; Mono raises it inside the
+    ''' splash's Visible = True, before its Show, which would show the window again.
     ''' </summary>
     Private Sub Main_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        BeginInvoke(New EventHandler(AddressOf applyStartSettings), sender, e)
+    End Sub
+
+    Private Sub applyStartSettings(ByVal sender As Object, ByVal e As EventArgs)
         If My.Settings.startHidden Then mnu_notify_hide_Click(sender, e)
         If My.Settings.startSteamAtStartup Then RunSteamToolStripMenuItem_Click(sender, e)
         If My.Settings.checkBulldozerAtStartup Then fnc.checkBuldozer()

@@ -55,13 +55,22 @@ Public Class PreferenceTests
         UI.Dialogs.Clear()
         Dim mark = StandIns.Mark()
         Try
-            Dim m = UI.FreshMain()
-            UI.Run(Sub() Application.DoEvents())
+            ' Main is shown as the program shows it: by the splash's end.
+            arma3tools_common.license.sign()
+            Dim splash As Launcher.StartScreen = Nothing, m As Launcher.Main = Nothing
+            UI.Run(Sub()
+                       Launcher.My.MyProject.Forms.Main = Nothing
+                       splash = New Launcher.StartScreen()
+                   End Sub)
+            UI.Invoke(splash, "SplashScreenEnd")
+            UI.Run(Sub() m = UI.Main())
             Assert.False(m.Visible)
+            UI.Invoke(m, "mnu_notify_Opening", m, New ComponentModel.CancelEventArgs())
+            Assert.True(UI.Item(Of ToolStripMenuItem)(m, "mnu_notify_show").Available)
             Assert.Contains("Steam.exe", StandIns.WaitFor(mark, "Steam.exe"))
             Assert.Contains(UI.Dialogs, Function(d) d.StartsWith("steam_appid.txt is missing"))
             SetSetting("startDebug", True)
-            Dim ex = Record.Exception(Sub() UI.Invoke(m, "Main_Shown", m, EventArgs.Empty))
+            Dim ex = Record.Exception(Sub() UI.Invoke(m, "applyStartSettings", m, EventArgs.Empty))
             Assert.Contains("kernel32", ex.ToString())
         Finally
             For Each name In {"startHidden", "startSteamAtStartup", "checkBulldozerAtStartup", "startDebug"}
