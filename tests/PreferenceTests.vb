@@ -68,6 +68,8 @@ Public Class PreferenceTests
             UI.Invoke(m, "mnu_notify_Opening", m, New ComponentModel.CancelEventArgs())
             Assert.True(UI.Item(Of ToolStripMenuItem)(m, "mnu_notify_show").Available)
             Assert.Contains("Steam.exe", StandIns.WaitFor(mark, "Steam.exe"))
+            ' The settings run after SplashScreenEnd's message, so their dialogs may still be open here.
+            UI.WaitUntil(Function() UI.Dialogs.Any(Function(d) d.StartsWith("steam_appid.txt is missing")))
             Assert.Contains(UI.Dialogs, Function(d) d.StartsWith("steam_appid.txt is missing"))
             SetSetting("startDebug", True)
             Dim ex = Record.Exception(Sub() UI.Invoke(m, "applyStartSettings", m, EventArgs.Empty))
