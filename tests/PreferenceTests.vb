@@ -68,8 +68,9 @@ Public Class PreferenceTests
             UI.Invoke(m, "mnu_notify_Opening", m, New ComponentModel.CancelEventArgs())
             Assert.True(UI.Item(Of ToolStripMenuItem)(m, "mnu_notify_show").Available)
             Assert.Contains("Steam.exe", StandIns.WaitFor(mark, "Steam.exe"))
-            ' The settings run after SplashScreenEnd's message, so their dialogs may still be open here.
-            UI.WaitUntil(Function() UI.Dialogs.Any(Function(d) d.StartsWith("steam_appid.txt is missing")))
+            ' The settings run after SplashScreenEnd's message: wait for the check's last dialog, so
+            ' none of its dialogs runs on into another test.
+            UI.WaitUntil(Function() UI.Dialogs.Any(Function(d) d.StartsWith("Bulldozer application is missing")))
             Assert.Contains(UI.Dialogs, Function(d) d.StartsWith("steam_appid.txt is missing"))
             SetSetting("startDebug", True)
             Dim ex = Record.Exception(Sub() UI.Invoke(m, "applyStartSettings", m, EventArgs.Empty))
