@@ -16,10 +16,11 @@ cd "$inst"
 export HOME="$inst/home" MONO_REGISTRY_PATH="$inst/registry" MONO_IOMAP=all PATH="$inst/hostbin:$PATH"
 # Mono's window system can fail while it shuts down after the last test, so the result comes
 # from the runner's report rather than its exit code.
-# StartTests run first and on their own (see there).
+# StartTests run first and on their own (see there). Xvfb runs with -noreset: it otherwise resets
+# when its last client has gone, and a program that connects meanwhile finds no display.
 run() {
   local cmd=(mono xunit.console.exe Launcher.Tests.dll -noappdomain -parallel none "$@")
-  if [ -n "$DISPLAY" ]; then "${cmd[@]}" || true; else xvfb-run -a -s "-screen 0 1024x768x24" "${cmd[@]}" || true; fi
+  if [ -n "$DISPLAY" ]; then "${cmd[@]}" || true; else xvfb-run -a -s "-screen 0 1024x768x24 -noreset" "${cmd[@]}" || true; fi
 }
 run -class Launcher.Tests.StartTests -xml start.xml
 run -noclass Launcher.Tests.StartTests -xml results.xml
