@@ -198,7 +198,7 @@ Partial Public Class Main
                     ' of False.
                     configuration.sCommand = application + " " + arguments
                     Print("sCommand=""" & configuration.sCommand & """", "INFO")
-                    Shell("cmd.exe /c """ & configuration.currentPath & """ & " & configuration.sCommand, AppWinStyle.MinimizedFocus)
+                    Shell("cmd.exe /c cd """ & configuration.currentPath & """ & " & configuration.sCommand, AppWinStyle.MinimizedFocus)
                 End If
 
                 'Open Directory
@@ -235,6 +235,7 @@ Partial Public Class Main
                 psi.WorkingDirectory = filename
 
                 psi.Arguments = arguments
+                psi.ErrorDialog = True
 
                 Dim p As Process
 
@@ -250,8 +251,6 @@ Partial Public Class Main
 
                 Print("EnvironmentVariables=" & psi.EnvironmentVariables.ToString, "INFO")
                 Print("WorkingDirectory=" & psi.WorkingDirectory.ToString, "INFO")
-
-                psi.ErrorDialog = True
 
 
             Case ProcessType.runInternalUI
@@ -513,13 +512,13 @@ Partial Public Class Main
 
         Print("checkInstallation", "INFO")
 
-        ' steam_api.dll is used as the marker that the launcher sits in the tools root. Me.Close
-        ' does not leave this method, so the registry checks below still run.
+        ' steam_api.dll is used as the marker that the launcher sits in the tools root.
         If Not My.Computer.FileSystem.FileExists(configuration.currentPath & "\steam_api.dll") Then
             MsgBox("Cannot continue, ""Arma3Tools.exe"" is supposed to be in the root directory of Arma 3 Tools.",
                    MsgBoxStyle.Critical,
                    title:=My.Resources.err_title_critical)
             Me.Close()
+            Exit Sub
         End If
 
         Print("checkInstallation/Registry", "INFO")

@@ -15,10 +15,11 @@ Public NotInheritable Class StartScreen
         LibCommon.Main.Init("Arma3Tools")
         ' The form stays disabled while the checks run, so it takes no input until they finish.
         Me.Enabled = False
-        If doNotRun Then Me.Close()
+        ' Under Mono a Close in Load does not end the program; Application.Exit does, as on Windows.
+        If doNotRun Then Me.Close() : Application.Exit() : Return
         CheckInstall()
-        ' Patch runs only after every check has finished.
-        Patch()
+        ' Patch runs only after every check has passed.
+        If _checkDone Then Patch()
         arma3tools_common.functions.isInternal()
         Me.Enabled = True
         l_version.Text = "v." & arma3tools_common.functions.application.readParameter("Arma 3 Tools", "version", "XX.X")
@@ -58,7 +59,7 @@ Public NotInheritable Class StartScreen
         debugApp.Print("Check dependencies", "INFO")
         Dim requirements As SharedResources.PrerequirementsStatus = New SharedResources.PrerequirementsStatus(True, True, True, True, True)
 
-        SharedResources.PrerequirementsVerifier.DetectPrerequirements()
+        requirements = SharedResources.PrerequirementsVerifier.DetectPrerequirements()
         debugApp.Print("	VisualCRuntime2010_X86: " + requirements.VisualCRuntime2010_X86_Version, "INFO")
         debugApp.Print("	VisualCRuntime2012_X86: " + requirements.VisualCRuntime2012_X86_Version, "INFO")
 
@@ -68,6 +69,7 @@ Public NotInheritable Class StartScreen
             SharedResources.MessageBox.Show("Missing dependencie(s):" + Environment.NewLine + "VisualCRuntime2010_X86 or VisualCRuntime2012_X86" + Environment.NewLine + "Run Arma 3 Tools from Steam to fix this issue.", "Arma 3 Tools")
             l_Dependencies.Image = My.Resources.taskFailed_ca
             Application.Exit()
+            Return
         End If
         If (Not doNotRun) Then
             debugApp.Print("Check system.drawing", "INFO")
@@ -133,21 +135,23 @@ Public NotInheritable Class StartScreen
                 newProcess.StartInfo.Arguments = "/parent=arma3tools /mode=validate /appID=233800"
                 newProcess.StartInfo.FileName = My.Application.Info.DirectoryPath + "\starter.exe"
                 newProcess.Start()
+                newProcess.Dispose()
                 ' Stopping the timer keeps the main window from opening while starter.exe
                 ' validates the install.
                 TimerOn(-1)
                 My.Application.ApplicationContext.ExitThread()
+                Return
             End If
             ProgressBar1.PerformStep()
 
             '/registry
             debugApp.Print("Check registry", "INFO")
-            ' Only an empty version value counts as not installed. The "none" default does not
-            ' match this test.
-            If arma3tools_common.functions.application.readParameter("Arma 3 Tools", "version", "none") = "" Then
+            ' A missing or empty version value counts as not installed.
+            If arma3tools_common.functions.application.readParameter("Arma 3 Tools", "version", "") = "" Then
                 TimerOn(-1)
 
                 NotInstalled()
+                Return
             Else
                 l_registry.Image = My.Resources.taskSucceeded_ca
             End If
@@ -160,8 +164,8 @@ Public NotInheritable Class StartScreen
             debugApp.Print("Initializing Arma3Tools...", "INFO")
 
         End If
-        ' delay_Tick waits for this flag. It is also set when the checks inside the If block were
-        ' skipped.
+        ' delay_Tick waits for this flag, and Load runs Patch only with it. A failed check that ends
+        ' the start returns before it.
         _checkDone = True
     End Sub
 

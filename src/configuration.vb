@@ -142,11 +142,11 @@ Public Class configuration
     End Sub
 
     ''' <summary>
-    ''' Runs only when the MountPOnStartup setting is on and P:\ already exists. VB "And" evaluates
+    ''' Runs only when the MountPOnStartup setting is on and P:\ is not there yet. VB "And" evaluates
     ''' both checks. The mount still goes through a confirmation step.
     ''' </summary>
     Public Shared Sub MountPonStartup()
-        If My.Settings.MountPOnStartup = True And My.Computer.FileSystem.DirectoryExists("P:\") = True Then
+        If My.Settings.MountPOnStartup = True And My.Computer.FileSystem.DirectoryExists("P:\") = False Then
             debugApp.diagLog("Mount P drive")
             Main.proceed(Main.ProcessType.askForConfirmation, "workdrive\workdrive.exe", "/mount /y", "")
         End If

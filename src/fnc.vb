@@ -54,7 +54,7 @@ Public Class fnc
         Main.Print("checkBuldozer()", "INFO")
         Const drivePath As String = "P:\"
 
-        My.Computer.FileSystem.DirectoryExists(drivePath)
+        If Not My.Computer.FileSystem.DirectoryExists(drivePath) Then Return
 
         'steam_appid.txt
         Dim input As String

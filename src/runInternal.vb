@@ -20,8 +20,8 @@ Public Class runInternal
             relPath = currentPath & "\" & Application
             Application = Application & "GUI"
         Else
-            Application = relPath & "\" & Application & "GUI.exe"
-            relPath = currentPath
+            Application = Application & "GUI.exe"
+            relPath = currentPath & "\" & relPath
         End If
         StartProcess(Application, relPath)
 
@@ -140,6 +140,7 @@ Public Class runInternal
             Main.Print(ex.StackTrace)
             'ignore
         End Try
+        externalProcess.Dispose()
         Main.Print("Process started: " & fileName)
     End Sub
 

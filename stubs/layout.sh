@@ -2,7 +2,8 @@
 # Builds the launcher and lays out a stand-in installation in the folder given ($1): the build
 # output, the folders StartScreen checks, the steam_api.dll marker, the stand-in tool program as
 # each executable the launcher starts, the host and .bat stand-ins, and the registry values the
-# installer and Steam would have written (under $1/home and $1/registry, see start.sh).
+# installer, the Visual C++ runtime and Steam would have written (under $1/home and $1/registry,
+# see start.sh).
 set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 dest=$(mkdir -p "$1" && cd "$1" && pwd)
@@ -35,3 +36,4 @@ reg() {
 }
 reg "$dest/home/.mono/registry/CurrentUser/software/bohemia interactive/arma 3 tools" version 1.0
 reg "$dest/registry/LocalMachine/software/valve/steam" InstallPath "$dest/steam"
+reg "$dest/registry/LocalMachine/software/microsoft/visualstudio/11.0/vc/runtimes/x86" Version v11.0.61030.00

@@ -38,12 +38,15 @@ Public Class CommandLineTests
     End Sub
 
     <Fact>
-    Public Sub StartupScriptAndOneTimePatchRunAtStart()
+    Public Sub StartupScriptRunsAndRunModeLeavesTheOneTimePatch()
         LibCommon.Config.RegSet("arma 3 tools", "patch", "0")
-        Dim lines = RunToEnd("/mode=run /tool=mapdisk", "buldozer_x64.exe")
-        Assert.Contains(lines, Function(l) l.Contains("runOnStartup.bat"))
-        Assert.Contains(lines, Function(l) l.Contains("buldozer_x64.exe"))
-        Assert.DoesNotContain(RunToEnd("/mode=run /tool=mapdisk"), Function(l) l.Contains("buldozer_x64.exe"))
+        Try
+            Dim lines = RunToEnd("/mode=run /tool=mapdisk", "buldozer_x64.exe")
+            Assert.Contains(lines, Function(l) l.Contains("runOnStartup.bat"))
+            Assert.DoesNotContain(lines, Function(l) l.Contains("buldozer_x64.exe"))
+        Finally
+            LibCommon.Config.RegSet("arma 3 tools", "patch", "1")
+        End Try
     End Sub
 
     <Fact>

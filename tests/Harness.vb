@@ -201,3 +201,19 @@ Public NotInheritable Class Steam
         Next
     End Sub
 End Class
+
+''' <summary>The project drive: Mono takes P:\ for a folder of that name in the current one.</summary>
+Public NotInheritable Class ProjectDrive
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function rmdir(path As String) As Integer
+    End Function
+
+    Public Shared Sub Mount()
+        Directory.CreateDirectory("P:\")
+    End Sub
+
+    ''' <summary>Mono's Directory.Delete adds a separator to the name and then cannot find it.</summary>
+    Public Shared Sub Unmount()
+        rmdir("P:\")
+    End Sub
+End Class

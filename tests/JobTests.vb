@@ -46,6 +46,9 @@ Public Class JobTests
     <Fact>
     Public Sub GuiToolStartsInItsFolder()
         Assert.EndsWith("bankrev", ClickAndWait("btn_bankRev", "bankRevGUI.exe"))
+        Dim mark = StandIns.Mark()
+        UI.Run(Sub() Launcher.Main.proceed(Launcher.Main.ProcessType.runInternalUI, "WAVToLIP", "", "Audio"))
+        Assert.EndsWith(Path.Combine(StandIns.Install, "audio"), StandIns.WaitFor(mark, "WAVToLIPGUI.exe"))
     End Sub
 
     <Fact>
@@ -257,13 +260,13 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub MountOnStartupNeedsTheDriveThere()
+    Public Sub MountOnStartupMountsTheMissingDrive()
         Dim mark = StandIns.Mark()
         UI.Run(Sub()
                    Launcher.My.Settings.MountPOnStartup = True
                    Launcher.configuration.MountPonStartup()
                    Launcher.My.Settings.MountPOnStartup = False
                End Sub)
-        Assert.Equal("", StandIns.WaitFor(mark, "workdrive", 1000))
+        Assert.Contains("workdrive\workdrive.exe /mount /y", StandIns.WaitFor(mark, "cmd.exe"))
     End Sub
 End Class

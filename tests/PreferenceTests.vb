@@ -55,6 +55,8 @@ Public Class PreferenceTests
         UI.Dialogs.Clear()
         Dim mark = StandIns.Mark()
         Try
+            ' The Buldozer check needs the drive.
+            ProjectDrive.Mount()
             ' Main is shown as the program shows it: by the splash's end.
             arma3tools_common.license.sign()
             Dim splash As Launcher.StartScreen = Nothing, m As Launcher.Main = Nothing
@@ -79,6 +81,7 @@ Public Class PreferenceTests
             For Each name In {"startHidden", "startSteamAtStartup", "checkBulldozerAtStartup", "startDebug"}
                 SetSetting(name, False)
             Next
+            ProjectDrive.Unmount()
             UI.Answer = DialogResult.OK
             Steam.Stop()
         End Try
@@ -90,8 +93,13 @@ Public Class PreferenceTests
         UI.Answer = DialogResult.Cancel
         UI.Dialogs.Clear()
         Try
+            ' Without the drive there is nothing to check or fix.
+            UI.Click(m, "BuldozerToolStripMenuItem")
+            Assert.Empty(UI.Dialogs)
+            ProjectDrive.Mount()
             UI.Click(m, "BuldozerToolStripMenuItem")
         Finally
+            ProjectDrive.Unmount()
             UI.Answer = DialogResult.OK
         End Try
         Assert.StartsWith("steam_appid.txt is missing", UI.Dialogs(0))

@@ -7,30 +7,65 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartReachesTheMainWindow()
-        Dim mark = StandIns.LauncherLogMark()
+        LibCommon.Config.RegSet("arma 3 tools", "patch", "0")
+        Dim mark = StandIns.LauncherLogMark(), standInsMark = StandIns.Mark()
         Using p = StandIns.Launch("")
             Try
                 Assert.True(StandIns.WaitForLauncherLog(mark, "END Main_Load"))
+                Assert.Contains("buldozer_x64.exe", StandIns.WaitFor(standInsMark, "buldozer_x64.exe"))
             Finally
                 p.Kill()
             End Try
         End Using
     End Sub
 
+    ''' <summary>Without the tools' version or a Visual C++ runtime the start ends after its message, before the one-time patch.</summary>
+    <Theory>
+    <InlineData("HKEY_CURRENT_USER\Software\bohemia interactive\arma 3 tools", "version")>
+    <InlineData("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\VisualStudio\11.0\VC\Runtimes\x86", "Version")>
+    Public Sub MissingRegistryValueStopsTheStartWithItsMessage(key As String, name As String)
+        Dim root = If(key.StartsWith("HKEY_CURRENT_USER"), Microsoft.Win32.Registry.CurrentUser, Microsoft.Win32.Registry.LocalMachine)
+        Dim subKey = key.Substring(key.IndexOf("\"c) + 1)
+        Dim value As Object
+        Using k = root.OpenSubKey(subKey, True)
+            value = k.GetValue(name)
+            k.DeleteValue(name)
+        End Using
+        LibCommon.Config.RegSet("arma 3 tools", "patch", "0")
+        Dim mark = StandIns.Mark()
+        Try
+            Using p = StandIns.Launch("")
+                Dim xdo = PressReturnWhenShown("^Arma 3 Tools$")
+                Assert.True(xdo.WaitForExit(30000))
+                Assert.True(p.WaitForExit(15000))
+            End Using
+            Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains("buldozer_x64.exe"))
+        Finally
+            ' Written through a key that is closed, so the next launcher finds it on disk.
+            Using k = root.OpenSubKey(subKey, True)
+                k.SetValue(name, value)
+            End Using
+            LibCommon.Config.RegSet("arma 3 tools", "patch", "1")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub MissingFolderStopsTheStartWithItsMessage()
         Dim docs = Path.Combine(StandIns.Install, "docs")
         Directory.Move(docs, docs & ".away")
+        LibCommon.Config.RegSet("arma 3 tools", "patch", "0")
         Dim mark = StandIns.Mark()
         Try
             Using p = StandIns.Launch("")
-                Dim xdo = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ""Arma3Tools: Launcher"" windowfocus %1 sleep 0.5 key Return") With {.UseShellExecute = False})
+                Dim xdo = PressReturnWhenShown("Arma3Tools: Launcher")
                 Assert.True(xdo.WaitForExit(30000))
                 Assert.Contains("/mode=validate", StandIns.WaitFor(mark, "starter.exe"))
                 Assert.True(p.WaitForExit(15000))
             End Using
+            Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains("buldozer_x64.exe"))
         Finally
             Directory.Move(docs & ".away", docs)
+            LibCommon.Config.RegSet("arma 3 tools", "patch", "1")
         End Try
     End Sub
 
@@ -45,6 +80,15 @@ Public Class StartTests
         Assert.True(arma3tools_common.license.isSigned())
         Assert.True(m.Enabled)
     End Sub
+
+    ''' <summary>
+    ''' Presses Return once a window titled title shows, in the window that has the focus: Mono gives it
+    ''' to its message box. A window focused through xdotool leaves the focus on the root when it
+    ''' closes, and later programs' message boxes then close at once.
+    ''' </summary>
+    Private Shared Function PressReturnWhenShown(title As String) As Process
+        Return Process.Start(New ProcessStartInfo("sh", "-c ""xdotool search --sync --onlyvisible --name '" & title & "' >/dev/null && sleep 0.5 && xdotool key Return""") With {.UseShellExecute = False})
+    End Function
 
     ''' <summary>The launcher, started with args, is still held by the window it shows after a few seconds.</summary>
     Private Shared Function HeldByItsWindow(args As String) As Boolean

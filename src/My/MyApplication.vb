@@ -31,6 +31,7 @@ Namespace My
                 myProcess.StartInfo.UseShellExecute = True
                 debugApp.logOperation("StartInfo=" + myProcess.StartInfo.FileName + "; " + myProcess.StartInfo.Domain + "; " + myProcess.StartInfo.WorkingDirectory)
                 myProcess.Start()
+                myProcess.Dispose()
             End If
             evaluateArgs(My.Application.CommandLineArgs)
             ' Set after evaluateArgs, so anything logged while arguments are handled uses the
@@ -44,10 +45,10 @@ Namespace My
         Private Sub my_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
             Dim appMessage As String = ""
             arma3tools_common.debug.write(e.Exception.Message, "INFO", False)
-            For Each kvp As Object In e.Exception.Data
-                appMessage += kvp + vbNewLine
-                arma3tools_common.debug.write(kvp, "ERROR", True)
-                My.Computer.FileSystem.WriteAllText(arma3tools_common.configuration.logFile, kvp, True)
+            For Each kvp As Collections.DictionaryEntry In e.Exception.Data
+                appMessage += $"{kvp.Key}: {kvp.Value}" + vbNewLine
+                arma3tools_common.debug.write($"{kvp.Key}: {kvp.Value}", "ERROR", True)
+                My.Computer.FileSystem.WriteAllText(arma3tools_common.configuration.logFile, $"{kvp.Key}: {kvp.Value}", True)
             Next
             e.ExitApplication = True
         End Sub
@@ -64,7 +65,7 @@ Namespace My
         ''' </summary>
         Public Sub evaluateArgs(ByVal args As System.Collections.ObjectModel.ReadOnlyCollection(Of String))
             'Tell launch mode to launcher
-            For Each element As String In My.Application.CommandLineArgs
+            For Each element As String In args
                 ' Only the prefix match is case-insensitive. The value keeps its original case
                 ' because it is cut from the raw element.
                 If element.ToLower.StartsWith(parentParam) Then
