@@ -41,7 +41,6 @@ Public Class StartTests
             End Using
             Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains("buldozer_x64.exe"))
         Finally
-            ' Written through a key that is closed, so the next launcher finds it on disk.
             Using k = root.OpenSubKey(subKey, True)
                 k.SetValue(name, value)
             End Using
