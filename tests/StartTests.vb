@@ -31,20 +31,12 @@ Public Class StartTests
             value = k.GetValue(name)
             k.DeleteValue(name)
         End Using
-        LibCommon.Config.RegSet("arma 3 tools", "patch", "0")
-        Dim mark = StandIns.Mark()
         Try
-            Using p = StandIns.Launch("")
-                Dim xdo = PressReturnWhenShown("^Arma 3 Tools$")
-                Assert.True(xdo.WaitForExit(30000))
-                Assert.True(p.WaitForExit(15000))
-            End Using
-            Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains("buldozer_x64.exe"))
+            StartEndsAfterItsMessage("^Arma 3 Tools$")
         Finally
             Using k = root.OpenSubKey(subKey, True)
                 k.SetValue(name, value)
             End Using
-            LibCommon.Config.RegSet("arma 3 tools", "patch", "1")
         End Try
     End Sub
 
@@ -52,19 +44,11 @@ Public Class StartTests
     Public Sub MissingFolderStopsTheStartWithItsMessage()
         Dim docs = Path.Combine(StandIns.Install, "docs")
         Directory.Move(docs, docs & ".away")
-        LibCommon.Config.RegSet("arma 3 tools", "patch", "0")
-        Dim mark = StandIns.Mark()
         Try
-            Using p = StandIns.Launch("")
-                Dim xdo = PressReturnWhenShown("Arma3Tools: Launcher")
-                Assert.True(xdo.WaitForExit(30000))
-                Assert.Contains("/mode=validate", StandIns.WaitFor(mark, "starter.exe"))
-                Assert.True(p.WaitForExit(15000))
-            End Using
-            Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains("buldozer_x64.exe"))
+            Dim mark = StartEndsAfterItsMessage("Arma3Tools: Launcher")
+            Assert.Contains("/mode=validate", StandIns.WaitFor(mark, "starter.exe"))
         Finally
             Directory.Move(docs & ".away", docs)
-            LibCommon.Config.RegSet("arma 3 tools", "patch", "1")
         End Try
     End Sub
 
@@ -79,6 +63,25 @@ Public Class StartTests
         Assert.True(arma3tools_common.license.isSigned())
         Assert.True(m.Enabled)
     End Sub
+
+    ''' <summary>
+    ''' Starts the launcher with the one-time patch due, answers the message titled title and asserts
+    ''' that the launcher ended without the patch. Returns the stand-ins' log mark from before the start.
+    ''' </summary>
+    Private Shared Function StartEndsAfterItsMessage(title As String) As Long
+        LibCommon.Config.RegSet("arma 3 tools", "patch", "0")
+        Dim mark = StandIns.Mark()
+        Try
+            Using p = StandIns.Launch("")
+                Assert.True(PressReturnWhenShown(title).WaitForExit(30000))
+                Assert.True(p.WaitForExit(15000))
+            End Using
+            Assert.DoesNotContain(StandIns.LinesSince(mark), Function(l) l.Contains("buldozer_x64.exe"))
+            Return mark
+        Finally
+            LibCommon.Config.RegSet("arma 3 tools", "patch", "1")
+        End Try
+    End Function
 
     ''' <summary>
     ''' Presses Return once a window titled title shows, in the window that has the focus: Mono gives it
