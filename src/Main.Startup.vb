@@ -1,12 +1,9 @@
-Imports System.Deployment.Application
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports Launcher.debugApp
 Imports Microsoft.Win32
-Imports NativeMethods
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
 Imports System.Security.Cryptography
-Imports SharedResources.A3EnfusionPackages
 
 
 Partial Public Class Main
