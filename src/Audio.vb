@@ -22,16 +22,16 @@ Public Class Audio
         Main.Print("Audio form close")
     End Sub
 
-    Private Sub btn_cfgConvert_Click(sender As Object, e As EventArgs) Handles btn_WAVToLIP.Click
+    Private Sub btn_WAVToLIP_Click(sender As Object, e As EventArgs) Handles btn_WAVToLIP.Click
         ' The three buttons differ only in the tool name they pass to Main.proceed.
         Main.proceed(Main.ProcessType.runInternalStandard_v2, "WAVToLIPGUI", "", "Audio")
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btn_WAVToWSS.Click
+    Private Sub btn_WAVToWSS_Click(sender As Object, e As EventArgs) Handles btn_WAVToWSS.Click
         Main.proceed(Main.ProcessType.runInternalStandard_v2, "WAVToWSSGUI", "", "Audio")
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btn_WSSDecoder.Click
+    Private Sub btn_WSSDecoder_Click(sender As Object, e As EventArgs) Handles btn_WSSDecoder.Click
         Main.proceed(Main.ProcessType.runInternalStandard_v2, "WSSDecoderGUI", "", "Audio")
     End Sub
 End Class

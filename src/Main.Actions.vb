@@ -308,7 +308,7 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_licence.Click, ShowLicenceToolStripMenuItem.Click
+    Private Sub btn_licence_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_licence.Click, ShowLicenceToolStripMenuItem.Click
         license.Show()
     End Sub
 
@@ -343,7 +343,7 @@ Partial Public Class Main
         item.Checked = value
     End Sub
 
-    Private Sub btn_audio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AudioToolStripMenuItem.Click
+    Private Sub AudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AudioToolStripMenuItem.Click
         proceed(ProcessType.standard,
                 "Audio")
     End Sub
@@ -374,8 +374,8 @@ Partial Public Class Main
         proceed(ProcessType.openDirectory, "CfgConvertFilechng")
     End Sub
 
-    Private Sub btn_DSSignFile_Click(ByVal sender As System.Object,
-                                     ByVal e As System.EventArgs) _
+    Private Sub btn_DSSignFileDir_Click(ByVal sender As System.Object,
+                                        ByVal e As System.EventArgs) _
         Handles btn_DSSignFileDir.Click
         proceed(ProcessType.openDirectory, "DSSignFile")
     End Sub
@@ -498,7 +498,7 @@ Partial Public Class Main
         proceed(ProcessType.openDirectory, "FileBank")
     End Sub
 
-    Private Sub btn_audio_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_audio.Click
+    Private Sub btn_audio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_audio.Click
         Audio.ShowDialog()
     End Sub
 
