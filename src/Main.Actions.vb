@@ -31,7 +31,7 @@ Partial Public Class Main
                 ' 1024 * 1024 * 40 = 41,943,040 bytes. For example, 52,428,800 bytes shows as "50"
                 ' MB, rounded to whole megabytes with digit grouping.
                 If size > 1024 * 1024 * 40 Then
-                    Dim csize As String = FormatNumber((size / 1024 / 1024), 0, TriState.UseDefault, TriState.UseDefault, TriState.True).ToString
+                    Dim csize As String = FormatNumber((size / 1024 / 1024), 0, TriState.UseDefault, TriState.UseDefault, TriState.True)
                     fnc.showNotify("You may want to cleanup the logs (CTRL+L). Log directory size: " & csize & "MB", 2, "Arma 3 Community Tools")
                     OpenLogsFolderToolStripMenuItem.ForeColor = Drawing.Color.DarkRed
                 End If
@@ -122,8 +122,7 @@ Partial Public Class Main
         configuration.readSettingsIni()
 
         Print("====================================================", "")
-        Dim parent As String = Process.GetCurrentProcess.ProcessName
-        Print("Parent: " & parent, "INFO")
+        Print("Parent: " & Process.GetCurrentProcess.ProcessName, "INFO")
         Print("BEGIN Main_Load", "INFO")
         checkInstallation()
         Print("END Main_Load", "INFO")
@@ -231,18 +230,15 @@ Partial Public Class Main
 
                 ' The working directory is the folder holding the executable, taken from the full
                 ' path in application.
-                Dim filename As String = My.Computer.FileSystem.GetFileInfo(application).DirectoryName
-                psi.WorkingDirectory = filename
+                psi.WorkingDirectory = My.Computer.FileSystem.GetFileInfo(application).DirectoryName
 
                 psi.Arguments = arguments
                 psi.ErrorDialog = True
 
-                Dim p As Process
-
                 ' A failed start is logged through log4net and shown, but execution continues to
                 ' the logging below and to "/proceed".
                 Try
-                    p = Process.Start(psi)
+                    Process.Start(psi)
                 Catch ex As Exception
                     Dim message As String = $"Cannot start {application} - {ex.Message}"
                     Logger.Log.Error(message)
@@ -250,7 +246,7 @@ Partial Public Class Main
                 End Try
 
                 Print("EnvironmentVariables=" & psi.EnvironmentVariables.ToString, "INFO")
-                Print("WorkingDirectory=" & psi.WorkingDirectory.ToString, "INFO")
+                Print("WorkingDirectory=" & psi.WorkingDirectory, "INFO")
 
 
             Case ProcessType.runInternalUI
@@ -575,9 +571,7 @@ Partial Public Class Main
                 ' still running.
                 psi.Arguments = "-silent"
 
-                Dim p As Process
-
-                p = Process.Start(psi)
+                Dim p As Process = Process.Start(psi)
 
                 p.WaitForExit(5000)
 
@@ -619,11 +613,7 @@ Partial Public Class Main
             Case Keys.E
                 If e.Modifiers = Keys.Control Then Options.ShowDialog()
             Case Keys.Q
-                If e.Modifiers = Keys.Control Then
-                    With Me
-                        .Close()
-                    End With
-                End If
+                If e.Modifiers = Keys.Control Then Me.Close()
 
             Case Keys.L
                 If e.Modifiers = Keys.Control Then proceed(ProcessType.openDirectory, "Logs")

@@ -12,14 +12,14 @@ Public Class Options
 
         ' Any value other than "1", including an empty or missing key, leaves "Use default"
         ' ticked.
-        Default_PathToA3.Checked = fnc.readIniKey("Arma3", "A3_User", "string") <> 1.ToString
+        Default_PathToA3.Checked = fnc.readIniKey("Arma3", "A3_User", "string") <> "1"
 
-        Default_PathToPDrive.Checked = fnc.readIniKey("P_Drive", "P_DriveUser", "string") <> 1.ToString
+        Default_PathToPDrive.Checked = fnc.readIniKey("P_Drive", "P_DriveUser", "string") <> "1"
 
         PathToPDrive.Text = fnc.readIniKey("P_Drive", "P_DrivePath", "string")
 
         ' Only an exact "1" ticks this box.
-        UseDiagExe.Checked = CStr(fnc.readIniKey("P_Drive", "P_DriveDiagExe", "string")) = (1).ToString
+        UseDiagExe.Checked = fnc.readIniKey("P_Drive", "P_DriveDiagExe", "string") = "1"
 
         PathToPoseidon.Text = fnc.readIniKey("thirdparty", "poseidonPath", "string")
 
@@ -68,7 +68,7 @@ Public Class Options
         GetFilePath.FileName = "poseidon.exe"
         GetFilePath.Filter = "Valide Exe file (poseidon.exe)|poseidon.exe;|All files (*.*)|*.*"
 
-        If My.Computer.FileSystem.DirectoryExists(PathToPoseidon.Text.ToString) Then
+        If My.Computer.FileSystem.DirectoryExists(PathToPoseidon.Text) Then
             GetFilePath.InitialDirectory = PathToPoseidon.Text
         End If
 
@@ -84,9 +84,7 @@ Public Class Options
             GetFolderPath.SelectedPath = PathToPDrive.Text
         End If
 
-        Dim res As DialogResult = GetFolderPath.ShowDialog
-
-        If res = DialogResult.OK Then
+        If GetFolderPath.ShowDialog = DialogResult.OK Then
             Dim folder = GetFolderPath.SelectedPath
             ' Both paths are expanded with GetFullPath before comparing, so the toolkit's own
             ' folder can't be picked as the P drive.

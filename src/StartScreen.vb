@@ -30,8 +30,7 @@ Public NotInheritable Class StartScreen
         ' The patch runs only while the registry value is "0", which is also the default when the
         ' value is absent. The value is set to "1" afterwards, so later launches skip it.
         If patch_state.Clean = "0" Then
-            Dim patch_app As String = "buldozer_x64.exe"
-            LibCommon.Modules.Tools.StartProcess(patch_app, IO.Path.Combine(LibCommon.Config.InstallDir, "patches"), New String() {}, False, False, False, 0, True)
+            LibCommon.Modules.Tools.StartProcess("buldozer_x64.exe", IO.Path.Combine(LibCommon.Config.InstallDir, "patches"), New String() {}, False, False, False, 0, True)
             LibCommon.Config.RegSet("arma 3 tools", "patch", "1")
         End If
     End Sub
@@ -57,9 +56,7 @@ Public NotInheritable Class StartScreen
         End If
 
         debugApp.Print("Check dependencies", "INFO")
-        Dim requirements As SharedResources.PrerequirementsStatus = New SharedResources.PrerequirementsStatus(True, True, True, True, True)
-
-        requirements = SharedResources.PrerequirementsVerifier.DetectPrerequirements()
+        Dim requirements As SharedResources.PrerequirementsStatus = SharedResources.PrerequirementsVerifier.DetectPrerequirements()
         debugApp.Print("	VisualCRuntime2010_X86: " + requirements.VisualCRuntime2010_X86_Version, "INFO")
         debugApp.Print("	VisualCRuntime2012_X86: " + requirements.VisualCRuntime2012_X86_Version, "INFO")
 

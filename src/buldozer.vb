@@ -30,17 +30,17 @@ Public Class buldozer
     Private Shared filesReturn As String = ""
 
     Public Shared Function appId() As Boolean
-        Dim x As String = ""
+        Dim content As String = ""
         If My.Computer.FileSystem.FileExists("p:\steam_appid.txt") Then
-            x = My.Computer.FileSystem.ReadAllText("p:\steam_appid.txt").Trim.ToLower
+            content = My.Computer.FileSystem.ReadAllText("p:\steam_appid.txt").Trim.ToLower
             ' InStr returns 0 when the text is absent. The file passes if either id appears
             ' anywhere in it, even alongside other text.
-            If InStr(x, "107410", CompareMethod.Text) = 0 And
-                InStr(x, "228820", CompareMethod.Text) = 0 Then
-                Main.Print("p:\steam_appid.txt exists but looks wrong. AppID=" + x, "WARNING")
+            If InStr(content, "107410", CompareMethod.Text) = 0 And
+                InStr(content, "228820", CompareMethod.Text) = 0 Then
+                Main.Print("p:\steam_appid.txt exists but looks wrong. AppID=" + content, "WARNING")
                 Return False
             End If
-            Main.Print("p:\steam_appid.txt exists and looks good. AppID=" + x, "INFO")
+            Main.Print("p:\steam_appid.txt exists and looks good. AppID=" + content, "INFO")
             Return True
         Else
             Main.Print("p:\steam_appid.txt does not exist.", "WARNING")
@@ -52,7 +52,7 @@ Public Class buldozer
         ' The result always starts with this prefix and, when files are missing, ends with a
         ' trailing ", ". Callers should use filesCheck, not the string, to decide success.
         Dim returnString As String = "Missing file(s): "
-        Dim miCount As Integer = 0
+        Dim missingCount As Integer = 0
         Dim FilesArray = {"dll\x86\PhysX3_x86.dll",
         "dll\x86\PhysX3Common_x86.dll",
         "dll\x86\PhysX3Cooking_x86.dll",
@@ -72,13 +72,13 @@ Public Class buldozer
         "bin\config.bin"}
         For Each sFile As String In FilesArray
             If IO.File.Exists("p:\" + sFile) Then Continue For
-            miCount += 1
+            missingCount += 1
             returnString += sFile + ", "
             filesCheck = False
         Next
         ' filesCheck is reset to True only when every file exists, so an earlier failure does not
         ' stick.
-        If miCount < 1 Then filesCheck = True
+        If missingCount < 1 Then filesCheck = True
         Return returnString
     End Function
 
@@ -92,10 +92,10 @@ Public Class buldozer
     End Function
 
     Public Shared Function isExternalViewerFromP() As Boolean
-        Dim eV As String = getExternalViewer()
+        Dim externalViewer As String = getExternalViewer()
         ' Also accepts a quoted path such as "P:\x.exe". Any value starting with p, not only the
         ' drive letter, passes.
-        If eV.ToLower.StartsWith("p") Or eV.ToLower.StartsWith("""p") Then
+        If externalViewer.ToLower.StartsWith("p") Or externalViewer.ToLower.StartsWith("""p") Then
             Return True
         End If
         Return False

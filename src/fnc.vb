@@ -34,13 +34,13 @@ Public Class fnc
     ''' True appends to the file and False overwrites it, so only the False path leaves the fixed id
     ''' as the file's sole line.
     ''' </summary>
-    Shared Sub fix_steamAppID(ByVal type As Boolean)
+    Shared Sub fix_steamAppID(ByVal append As Boolean)
         Main.Print("fix_steamAppID", "FIX")
         Dim file As System.IO.StreamWriter
         Dim output As String
 
         output = "P:\steam_appid.txt"
-        file = My.Computer.FileSystem.OpenTextFileWriter(output, type)
+        file = My.Computer.FileSystem.OpenTextFileWriter(output, append)
 
         file.WriteLine("107410")
         file.Close()

@@ -5,8 +5,8 @@ Public Class ProjectDrive
     ''' Starts at 5 with an empty argument to match the debug button checked on Load; each mode must
     ''' keep its argument in step.
     ''' </summary>
-    Private _mode = 5
-    Private _argument = ""
+    Private _mode As Integer = 5
+    Private _argument As String = ""
 
     '
     '   This window;
@@ -67,7 +67,7 @@ Public Class ProjectDrive
         configuration.Result = AskUser(_mode)
 
         If configuration.Result = MsgBoxResult.Yes Then
-            runInternal.standard("workdrive", "workdrive", CStr(_argument), False)
+            runInternal.standard("workdrive", "workdrive", _argument, False)
         Else
             Exit Sub
         End If
@@ -77,7 +77,7 @@ Public Class ProjectDrive
     Private Function AskUser(ByVal mode As Integer) As DialogResult
 
         Dim icon As MessageBoxIcon = MessageBoxIcon.Question
-        Dim msg As Object
+        Dim msg As String
 
         Select Case mode
 
@@ -105,7 +105,7 @@ Public Class ProjectDrive
         End If
 
         ' Unescape turns the literal "\n" sequences into real line breaks.
-        Return MessageBox.Show(Regex.Unescape(msg), "Continue?", MessageBoxButtons.YesNo, CType(icon, MessageBoxIcon))
+        Return MessageBox.Show(Regex.Unescape(msg), "Continue?", MessageBoxButtons.YesNo, icon)
     End Function
 
     Private Function AskUserExtractGameData() As DialogResult
