@@ -32,11 +32,11 @@ Partial Public Class Main
                 ' MB, rounded to whole megabytes with digit grouping.
                 If size > 1024 * 1024 * 40 Then
                     Dim csize As String = FormatNumber((size / 1024 / 1024), 0, TriState.UseDefault, TriState.UseDefault, TriState.True)
-                    fnc.showNotify("You may want to cleanup the logs (CTRL+L). Log directory size: " & csize & "MB", 2, "Arma 3 Community Tools")
+                    fnc.showNotify("You may want to cleanup the logs (CTRL+L). Log directory size: " & csize & "MB", ToolTipIcon.Warning, "Arma 3 Community Tools")
                     OpenLogsFolderToolStripMenuItem.ForeColor = Drawing.Color.DarkRed
                 End If
             Else
-                fnc.showNotify("You may want to cleanup the logs (CTRL+L). It contains more than 100 files.", 2, "Arma 3 Community Tools")
+                fnc.showNotify("You may want to cleanup the logs (CTRL+L). It contains more than 100 files.", ToolTipIcon.Warning, "Arma 3 Community Tools")
                 OpenLogsFolderToolStripMenuItem.ForeColor = Drawing.Color.DarkRed
             End If
         End If
@@ -156,7 +156,7 @@ Partial Public Class Main
         Print("proceed [Application=""" & application & """ type=" & type & " Arguments=""" & arguments & """ path=""" & path & """]", "INFO")
         ' The notification is shown before any existence check, so it also appears when the tool
         ' turns out to be missing.
-        fnc.showNotify(application + " is starting.", 1, "Arma 3 Community Tools")
+        fnc.showNotify(application + " is starting.", ToolTipIcon.Info, "Arma 3 Community Tools")
 
         Select Case type
             'Run standard executable
@@ -273,7 +273,7 @@ Partial Public Class Main
     ''' </summary>
     Public Sub main_error(ByVal errorType As Integer, Optional ByVal text As String = "")
         '0 does not exist
-        fnc.showNotify("An error occured, please, check your installation.", 3, My.Resources.err_title_critical)
+        fnc.showNotify("An error occured, please, check your installation.", ToolTipIcon.Error, My.Resources.err_title_critical)
         My.Computer.Audio.Play(My.Resources.snd_error, AudioPlayMode.Background)
         If errorType = 0 Then
             MessageBox.Show(My.Resources.err_1 + text, My.Resources.err_title_critical, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -390,7 +390,7 @@ Partial Public Class Main
             steam_api.SteamAPI_Shutdown()
         Else
             Dim message As String = "Steam must be running to use AddonBuilder"
-            fnc.showNotify(message, 3, "Arma 3 Community Tools")
+            fnc.showNotify(message, ToolTipIcon.Error, "Arma 3 Community Tools")
             MsgBox(message, MsgBoxStyle.Critical)
         End If
 
@@ -425,7 +425,7 @@ Partial Public Class Main
         proceed(ProcessType.standard,
                 "Arma3Tools_diag_retail.bat",
                 "-autoStart")
-        fnc.showNotify("Diagnostic started, please wait until a new windows is opened with the report.", 1, "Arma 3 Community Tools")
+        fnc.showNotify("Diagnostic started, please wait until a new windows is opened with the report.", ToolTipIcon.Info, "Arma 3 Community Tools")
     End Sub
 
     Private Sub btn_ImageToPaa_Click(ByVal sender As System.Object,

@@ -94,7 +94,7 @@ Public Class fnc
         Main.Print("/checkBuldozer", "INFO")
     End Sub
 
-    Shared Sub showNotify(ByVal text As String, Optional ByVal icon As Integer = 1, Optional ByVal title As String = "Arma 3 Community Tools")
+    Shared Sub showNotify(ByVal text As String, Optional ByVal icon As Integer = ToolTipIcon.Info, Optional ByVal title As String = "Arma 3 Community Tools")
         ' An explicit empty title falls back to the default as well, so a balloon never shows
         ' without a title.
         title = IIf(title = "", "Arma 3 Community Tools", title)
@@ -111,11 +111,11 @@ Public Class fnc
     End Sub
 
     Shared Sub showNotifyStartExternal(ByVal application As String)
-        showNotify("You have started a non official tool, use at your own risks.", 2, application)
+        showNotify("You have started a non official tool, use at your own risks.", ToolTipIcon.Warning, application)
     End Sub
 
     Shared Sub showNotifyStartNonSupported(ByVal application As String)
-        showNotify("You have started a tool from an old tools suite, No support will be provided.", 2, application)
+        showNotify("You have started a tool from an old tools suite, No support will be provided.", ToolTipIcon.Warning, application)
     End Sub
 
     Shared Function isRunningSteam() As Boolean
