@@ -46,9 +46,10 @@ Namespace My
             Dim appMessage As String = ""
             arma3tools_common.debug.write(e.Exception.Message, "INFO", False)
             For Each kvp As Collections.DictionaryEntry In e.Exception.Data
-                appMessage += $"{kvp.Key}: {kvp.Value}" + vbNewLine
-                arma3tools_common.debug.write($"{kvp.Key}: {kvp.Value}", "ERROR", True)
-                My.Computer.FileSystem.WriteAllText(arma3tools_common.configuration.logFile, $"{kvp.Key}: {kvp.Value}", True)
+                Dim entry As String = $"{kvp.Key}: {kvp.Value}"
+                appMessage += entry + vbNewLine
+                arma3tools_common.debug.write(entry, "ERROR", True)
+                My.Computer.FileSystem.WriteAllText(arma3tools_common.configuration.logFile, entry, True)
             Next
             e.ExitApplication = True
         End Sub
